@@ -324,5 +324,28 @@ ErrorHandler:
 
         End Function
 
+        ''' <summary>
+        ''' The total over the count, rounded to the nearest nRound and shown with no decimals
+        ''' behind the prefix, e.g. "$1,230"; "n/a" when the count is 0.
+        ''' </summary>
+        Private Function RoundToString(ByVal sPrefix As String, ByVal nRound As Integer, ByVal dTotal As Double, ByVal dCount As Double) As String
+            If dCount = 0 Then
+                RoundToString = "n/a"
+            Else
+                RoundToString = sPrefix & FormatNumber(CLng(dTotal / dCount / nRound) * nRound, 0)
+            End If
+        End Function
+
+        ''' <summary>
+        ''' Rounds a dollar figure to the nearest 10 below 10,000 in size, else to the nearest 100.
+        ''' </summary>
+        Private Function AutoRnd(ByVal dValue As Double) As Double
+            If Math.Abs(dValue) < 10000 Then
+                AutoRnd = CLng(dValue / 10) * 10
+            Else
+                AutoRnd = CLng(dValue / 100) * 100
+            End If
+        End Function
+
 
     End Class

@@ -360,4 +360,23 @@ ErrHandler:
         UpdateIntnCalcs = False
         Exit Function
 	End Function
+
+    ''' <summary>
+    ''' By the scenario's check box, enables the lb/kg boxes and disables the percentage boxes, or
+    ''' the reverse, and stores the measure: "Value" when checked, "Percent" otherwise.
+    ''' </summary>
+    Private Sub UpdateWtLossOptions(ByVal nScenario As Integer)
+        Dim bValue As Boolean
+
+        bValue = (CType(FindControl(Me, "chkWtLoss" & nScenario), CheckBox).CheckState = System.Windows.Forms.CheckState.Checked)
+        FindControl(Me, "txtWtLoss" & nScenario & "_1").Enabled = bValue
+        FindControl(Me, "txtWtLoss" & nScenario & "_2").Enabled = bValue
+        FindControl(Me, "txtWtLossPct" & nScenario & "_1").Enabled = Not bValue
+        FindControl(Me, "txtWtLossPct" & nScenario & "_2").Enabled = Not bValue
+        If bValue Then
+            dsObesity.Tables("InScen" & nScenario & "IntnWgtMeasure").Rows(1)(1) = "Value"
+        Else
+            dsObesity.Tables("InScen" & nScenario & "IntnWgtMeasure").Rows(1)(1) = "Percent"
+        End If
+    End Sub
 End Class

@@ -737,4 +737,108 @@ ErrorHandler:
         Exit Function
     End Function
 
+    ''' <summary>
+    ''' Medical plus work-loss savings. The medical part is CalcIntnSaveMed's for the same
+    ''' arguments; the work-loss part moves the same participants down the same BMI grid and values
+    ''' the work days lost at each point (column 3 of the table) at what CalcIntnAllCosts charges for
+    ''' a lost work day. "Number" gives money, per participant or in total by nCBAUnit; otherwise
+    ''' the saving is in hundredths of a percent of the medical plus work-loss cost before the loss.
+    ''' </summary>
+    Private Function CalcIntnSaveAll(ByVal nTargetPop As Integer, ByVal sngEnteredPartRate As Single, ByVal nIntnCopayDollars As Integer, ByVal rngTargetPopCosts As Object, ByVal nCBAUnit As Integer, ByVal strWtLossForm As String, ByVal sngWtLoss As Single, Optional ByVal strNumPct As String = "Number") As Long
+
+        Dim rng1d As DataTable
+        Dim rngIndivInputs As DataTable
+        Dim i As Integer
+        Dim nMoved As Integer
+        Dim sngBMI(64) As Single
+        Dim nCategory(64) As Integer
+        Dim sngPartNums(64) As Single
+        Dim sngRowTotals(3) As Single
+        Dim lBandCounts(3) As Long
+        Dim sngComorbidPrev As Single
+        Dim sngLostWtBMI As Single
+        Dim BenNum As Double
+        Dim ValueTotal As Double
+        Dim dblMedBefore As Double
+        Dim dblDaysBefore As Double
+        Dim dblDaysAfter As Double
+        Dim dblDayValue As Double
+        Dim dblWorkSave As Double
+
+        On Error GoTo ErrorHandler
+
+        rng1d = CType(rngTargetPopCosts, DataTable)
+        rngIndivInputs = dsObesity.Tables("ListIntnTargetPops")
+        sngComorbidPrev = CalcComorbidPrev(nTargetPop)
+        lBandCounts(0) = lObeseCountTotal_OW
+        lBandCounts(1) = lObeseCountTotal_Ob1
+        lBandCounts(2) = lObeseCountTotal_Ob2
+        lBandCounts(3) = lObeseCountTotal_Ob3
+
+        ' The same points take part as in CalcIntnSaveMed: inside the target's BMI range, 25 or
+        ' over, and in a BMI group that has staff.
+        For i = 0 To 64
+            sngBMI(i) = 18 + (i * 0.5)
+            If sngBMI(i) < 30 Then
+                nCategory(i) = 0
+            ElseIf sngBMI(i) < 35 Then
+                nCategory(i) = 1
+            ElseIf sngBMI(i) < 40 Then
+                nCategory(i) = 2
+            Else
+                nCategory(i) = 3
+            End If
+            If sngBMI(i) >= rngIndivInputs.Rows(nTargetPop + 1).Item(2) And sngBMI(i) < rngIndivInputs.Rows(nTargetPop + 1).Item(3) And sngBMI(i) >= 25 And lBandCounts(nCategory(i)) > 0 Then
+                sngPartNums(i) = CType(rng1d.Rows(i + 1).Item(1), Single)
+                sngRowTotals(nCategory(i)) = sngRowTotals(nCategory(i)) + sngPartNums(i)
+            End If
+        Next i
+
+        For i = 0 To 64
+            If sngPartNums(i) > 0 Then
+                BenNum = sngPartNums(i) / sngRowTotals(nCategory(i)) * lBandCounts(nCategory(i)) * sngEnteredPartRate / 100
+                ' Target 10 takes every member at BMI 40 and over, as CalcIntnSaveMed does.
+                If Not (nTargetPop = 10 And nCategory(i) = 3) Then BenNum = BenNum * sngComorbidPrev
+                If strWtLossForm = "lbs" Then
+                    sngLostWtBMI = CSng(Int(sngWtLoss / 3.2) * 0.5)
+                ElseIf strWtLossForm = "kgs" Then
+                    sngLostWtBMI = CSng(Int(sngWtLoss / 1.45) * 0.5)
+                Else
+                    sngLostWtBMI = CSng(Int((sngWtLoss / 100) * sngBMI(i) * 2) * 0.5)
+                End If
+                nMoved = CInt((sngBMI(i) - sngLostWtBMI - 18) * 2)
+                If nMoved < 0 Then nMoved = 0
+                ValueTotal = ValueTotal + BenNum
+                dblMedBefore = dblMedBefore + BenNum * rng1d.Rows(i + 1).Item(2)
+                dblDaysBefore = dblDaysBefore + BenNum * rng1d.Rows(i + 1).Item(3)
+                dblDaysAfter = dblDaysAfter + BenNum * rng1d.Rows(nMoved + 1).Item(3)
+            End If
+        Next i
+
+        If ValueTotal > 0 Then
+            ' A lost day is valued as CalcIntnAllCosts values it, 8 hours of the participants'
+            ' weighted hourly compensation; 100 days are asked for so that the cents are kept.
+            dblDayValue = CalcIntnAllCosts(nTargetPop, sngEnteredPartRate, 0, 0, 100, 0, 0) / 100
+            dblWorkSave = dblDayValue * (dblDaysBefore - dblDaysAfter) / ValueTotal
+            If strNumPct = "Number" Then
+                If nCBAUnit <> 0 Then
+                    dblWorkSave = CalcNumParticipants(nTargetPop, sngEnteredPartRate, nIntnCopayDollars) * dblWorkSave
+                End If
+                CalcIntnSaveAll = CLng(CalcIntnSaveMed(nTargetPop, sngEnteredPartRate, nIntnCopayDollars, rng1d, nCBAUnit, strWtLossForm, sngWtLoss, "Number") + dblWorkSave)
+            Else
+                ' Per participant: the saving over the medical cost borne for employees with
+                ' benefits plus the value of the days lost, both before the loss.
+                CalcIntnSaveAll = CLng(10000 * (CalcIntnSaveMed(nTargetPop, sngEnteredPartRate, nIntnCopayDollars, rng1d, 0, strWtLossForm, sngWtLoss, "Number") + dblWorkSave) / ((sngPercentBenefitsOverall * dblMedBefore + dblDayValue * dblDaysBefore) / ValueTotal))
+            End If
+        Else
+            CalcIntnSaveAll = 0
+        End If
+
+        Exit Function
+
+ErrorHandler:
+        MessageBox.Show(Err.Description, "CalcIntnSaveAll Error " & Err.Number.ToString, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Exit Function
+    End Function
+
 End Class
