@@ -764,6 +764,7 @@ ErrorHandler:
         Dim dblDaysAfter As Double
         Dim dblDayValue As Double
         Dim dblWorkSave As Double
+        Dim dblCostBefore As Double
 
         On Error GoTo ErrorHandler
 
@@ -828,7 +829,10 @@ ErrorHandler:
             Else
                 ' Per participant: the saving over the medical cost borne for employees with
                 ' benefits plus the value of the days lost, both before the loss.
-                CalcIntnSaveAll = CLng(10000 * (CalcIntnSaveMed(nTargetPop, sngEnteredPartRate, nIntnCopayDollars, rng1d, 0, strWtLossForm, sngWtLoss, "Number") + dblWorkSave) / ((sngPercentBenefitsOverall * dblMedBefore + dblDayValue * dblDaysBefore) / ValueTotal))
+                dblCostBefore = (sngPercentBenefitsOverall * dblMedBefore + dblDayValue * dblDaysBefore) / ValueTotal
+                If dblCostBefore > 0 Then
+                    CalcIntnSaveAll = CLng(10000 * (CalcIntnSaveMed(nTargetPop, sngEnteredPartRate, nIntnCopayDollars, rng1d, 0, strWtLossForm, sngWtLoss, "Number") + dblWorkSave) / dblCostBefore)
+                End If
             End If
         Else
             CalcIntnSaveAll = 0
