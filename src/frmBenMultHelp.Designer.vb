@@ -55,7 +55,7 @@ Partial Friend Class frmBenMultHelp
         Me.MinimizeBox = False
         Me.Name = "frmBenMultHelp"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "What is a benefits multiplier?"
         Me.ResumeLayout(False)
 

@@ -379,4 +379,201 @@ ErrHandler:
             dsObesity.Tables("InScen" & nScenario & "IntnWgtMeasure").Rows(1)(1) = "Percent"
         End If
     End Sub
+
+    Private Sub DecimalCheck_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDiscountRate.KeyPress, txtIntnCopay1.KeyPress, txtIntnCopay2.KeyPress, txtIntnCost1_1.KeyPress, txtIntnCost1_2.KeyPress, txtIntnCost2_1.KeyPress, txtIntnCost2_2.KeyPress, txtPartRate1.KeyPress, txtPartRate2.KeyPress, txtWorkDaysLost1_1.KeyPress, txtWorkDaysLost1_2.KeyPress, txtWorkDaysLost2_1.KeyPress, txtWorkDaysLost2_2.KeyPress, txtWtLoss1_1.KeyPress, txtWtLoss1_2.KeyPress, txtWtLoss2_1.KeyPress, txtWtLoss2_2.KeyPress, txtWtLossPct1_1.KeyPress, txtWtLossPct1_2.KeyPress, txtWtLossPct2_1.KeyPress, txtWtLossPct2_2.KeyPress, txtYrsCost1.KeyPress, txtYrsCost2.KeyPress, txtYrsEffect1.KeyPress, txtYrsEffect2.KeyPress
+
+        If Char.IsDigit(e.KeyChar) Then Exit Sub
+        Select Case Asc(e.KeyChar)
+
+            Case 13
+                ' Enter moves focus on like Tab, which also fires Leave on this box.
+                SendKeys.Send("{tab}")
+                e.Handled = True
+
+            Case Else
+                Select Case CStr(e.KeyChar)
+
+                    Case ".", ","
+                        ' One '.' and one ',' are allowed each.
+                        If CType(sender, TextBox).Text.IndexOf(e.KeyChar) = -1 Then Exit Sub
+
+                    Case Chr(8), Chr(22), Chr(24), Chr(3)
+                        ' Allow BACKSPACE, CTRL+V, CTRL+X, and CTRL+C.
+                        Exit Sub
+
+                End Select
+                e.Handled = True
+        End Select
+
+    End Sub
+
+    ''' <summary>
+    ''' Stores a left box in its In table, in the unit frmOutput_Load reads back (the rates, weight
+    ''' losses and copay shown times 100 are stored divided by 100), then recalculates the scenario,
+    ''' or both for the discount rate. A value over the bound its label gives is set back to it.
+    ''' </summary>
+    Private Sub IntnInput_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDiscountRate.Leave, txtIntnCopay1.Leave, txtIntnCopay2.Leave, txtIntnCost1_1.Leave, txtIntnCost1_2.Leave, txtIntnCost2_1.Leave, txtIntnCost2_2.Leave, txtPartRate1.Leave, txtPartRate2.Leave, txtWorkDaysLost1_1.Leave, txtWorkDaysLost1_2.Leave, txtWorkDaysLost2_1.Leave, txtWorkDaysLost2_2.Leave, txtWtLoss1_1.Leave, txtWtLoss1_2.Leave, txtWtLoss2_1.Leave, txtWtLoss2_2.Leave, txtWtLossPct1_1.Leave, txtWtLossPct1_2.Leave, txtWtLossPct2_1.Leave, txtWtLossPct2_2.Leave, txtYrsCost1.Leave, txtYrsCost2.Leave, txtYrsEffect1.Leave, txtYrsEffect2.Leave
+        On Error GoTo ErrHandler
+        Dim txt As TextBox = CType(sender, TextBox)
+        ' txtWtLoss2_1 is the base name "WtLoss", scenario 2, year 1.
+        Dim mName As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(txt.Name, "^txt(\D+)(\d)?(?:_(\d))?$")
+        Dim sScen As String = mName.Groups(2).Value
+        Dim sTable As String, dScale As Double = 1, dMax As Double = 0
+
+        Select Case mName.Groups(1).Value
+            Case "DiscountRate"
+                sTable = "DiscountRate"
+                dScale = 100
+                dMax = 8
+            Case "PartRate"
+                sTable = "PartRate"
+                dScale = 100
+                dMax = 100
+            Case "IntnCopay"
+                sTable = "Copay"
+                dScale = 100
+                dMax = 100
+            Case "WtLoss"
+                sTable = "WgtNumberLoss"
+                dScale = 100
+            Case "WtLossPct"
+                sTable = "WgtPctLoss"
+                dScale = 100
+                dMax = 100
+            Case "IntnCost"
+                sTable = "Cost"
+            Case "WorkDaysLost"
+                sTable = "WorkDaysLost"
+            Case "YrsCost"
+                sTable = "YrsCosts"
+                dMax = 20
+            Case Else
+                sTable = "YrsEffect"
+                dMax = 20
+        End Select
+        If sScen <> "" Then sTable = "Scen" & sScen & "Intn" & sTable
+        If mName.Groups(3).Value <> "" Then sTable = sTable & "_Yr" & mName.Groups(3).Value
+
+        If IsNumeric(txt.Text) Then
+            If dMax > 0 And CDbl(txt.Text) > dMax Then
+                MsgBox("This value must be no more than " & dMax & ".")
+                txt.Text = CStr(dMax)
+            End If
+            dsObesity.Tables("In" & sTable).Rows(1)(1) = CDbl(txt.Text) / dScale
+        End If
+
+        If sScen = "" Then
+            UpdateIntnCalcs(1)
+            UpdateIntnCalcs(2)
+        Else
+            UpdateIntnCalcs(CInt(sScen))
+        End If
+        Exit Sub
+ErrHandler:
+        MessageBox.Show(Err.Description, "IntnInput_Leave Error " & Err.Number.ToString, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Sub
+
+    Private Sub IntnCombo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboCBAUnit1.KeyPress, cboCBAUnit2.KeyPress, cboCostUnit1.KeyPress, cboCostUnit2.KeyPress, cboScenName1.KeyPress, cboScenName2.KeyPress, cboTargetPop1.KeyPress, cboTargetPop2.KeyPress, cboWtLossUnit.KeyPress
+        If Asc(e.KeyChar) = 13 Then
+            SendKeys.Send("{tab}")
+            e.Handled = True
+        ElseIf Not (sender Is cboScenName1 Or sender Is cboScenName2) Then
+            ' These boxes take their value from the list only.
+            e.Handled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Stores a list pick in its In table and recalculates; does nothing while Load fills the boxes.
+    ''' The weight-loss check box also recalculates, which switches its scenario's boxes over.
+    ''' </summary>
+    Private Sub IntnCombo_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboCBAUnit1.SelectedIndexChanged, cboCBAUnit2.SelectedIndexChanged, cboCostUnit1.SelectedIndexChanged, cboCostUnit2.SelectedIndexChanged, cboScenName1.SelectedIndexChanged, cboScenName2.SelectedIndexChanged, cboTargetPop1.SelectedIndexChanged, cboTargetPop2.SelectedIndexChanged, cboWtLossUnit.SelectedIndexChanged, chkWtLoss1.CheckedChanged, chkWtLoss2.CheckedChanged
+        On Error GoTo ErrHandler
+        If Not bFullyLoaded Then Exit Sub
+        Dim ctl As Control = CType(sender, Control)
+        Dim nScenario As Integer = Val(Strings.Right(ctl.Name, 1))
+
+        If sender Is cboWtLossUnit Then
+            dsObesity.Tables("InIntnWgtUnit").Rows(1)(1) = cboWtLossUnit.Text
+            lblWtLossUnit1_1.Text = cboWtLossUnit.Text
+            lblWtLossUnit1_2.Text = cboWtLossUnit.Text
+            lblWtLossUnit2_1.Text = cboWtLossUnit.Text
+            lblWtLossUnit2_2.Text = cboWtLossUnit.Text
+            UpdateIntnCalcs(1)
+            UpdateIntnCalcs(2)
+        ElseIf ctl.Name.StartsWith("cboScenName") Then
+            dsObesity.Tables("InScen" & nScenario & "Name").Rows(1)(1) = ctl.Text
+        Else
+            If ctl.Name.StartsWith("cboTargetPop") Then
+                dsObesity.Tables("InScen" & nScenario & "IntnTargetPop").Rows(1)(1) = CType(sender, ComboBox).SelectedIndex
+            ElseIf ctl.Name.StartsWith("cboCostUnit") Then
+                dsObesity.Tables("InScen" & nScenario & "IntnCostUnit").Rows(1)(1) = CType(sender, ComboBox).SelectedIndex
+            ElseIf ctl.Name.StartsWith("cboCBAUnit") Then
+                dsObesity.Tables("InScen" & nScenario & "IntnCBAUnit").Rows(1)(1) = CType(sender, ComboBox).SelectedIndex
+            End If
+            UpdateIntnCalcs(nScenario)
+        End If
+        Exit Sub
+ErrHandler:
+        MessageBox.Show(Err.Description, "IntnCombo_SelectedIndexChanged Error " & Err.Number.ToString, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Sub
+
+    Private Sub tabOutput_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabOutput.SelectedIndexChanged
+        ' From now on UpdateIntnCalcs warns when a scenario has no participants.
+        If tabOutput.SelectedTab Is tpgIntn Then bBenTabLoaded = True
+    End Sub
+
+    ''' <summary>
+    ''' Puts one scenario's inputs back to the values Util.ResetModel gives them, in the dataset and
+    ''' in the boxes, and its name back to the one the screen opened with; the other stays.
+    ''' </summary>
+    Private Sub btnReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReset1.Click, btnReset2.Click
+        On Error GoTo ErrHandler
+        Dim n As Integer = IIf(sender Is btnReset1, 1, 2)
+        Dim s As String = "InScen" & n & "Intn"
+        Dim sBox As String
+
+        With dsObesity
+            .Tables("InScen" & n & "Name").Rows(1)(1) = IIf(n = 1, strScen1NameTemp, strScen2NameTemp)
+            .Tables(s & "TargetPop").Rows(1)(1) = 0
+            .Tables(s & "PartRate").Rows(1)(1) = 0.5
+            .Tables(s & "WgtMeasure").Rows(1)(1) = "Value"
+            .Tables(s & "WgtNumberLoss_Yr1").Rows(1)(1) = 0
+            .Tables(s & "WgtNumberLoss_Yr2").Rows(1)(1) = 0
+            .Tables(s & "WgtPctLoss_Yr1").Rows(1)(1) = 0
+            .Tables(s & "WgtPctLoss_Yr2").Rows(1)(1) = 0
+            .Tables(s & "YrsEffect").Rows(1)(1) = 20
+            .Tables(s & "CostUnit").Rows(1)(1) = 0
+            .Tables(s & "Cost_Yr1").Rows(1)(1) = 0
+            .Tables(s & "Cost_Yr2").Rows(1)(1) = 0
+            .Tables(s & "Copay").Rows(1)(1) = 0
+            .Tables(s & "WorkDaysLost_Yr1").Rows(1)(1) = 0
+            .Tables(s & "WorkDaysLost_Yr2").Rows(1)(1) = 0
+            .Tables(s & "YrsCosts").Rows(1)(1) = 20
+            .Tables(s & "CBAUnit").Rows(1)(1) = 0
+        End With
+
+        ' The boxes are filled as frmOutput_Load fills them, without recalculating on each change.
+        bFullyLoaded = False
+        FindControl(Me, "cboScenName" & n).Text = dsObesity.Tables("InScen" & n & "Name").Rows(1)(1)
+        CType(FindControl(Me, "cboTargetPop" & n), ComboBox).SelectedIndex = 0
+        CType(FindControl(Me, "cboCostUnit" & n), ComboBox).SelectedIndex = 0
+        CType(FindControl(Me, "cboCBAUnit" & n), ComboBox).SelectedIndex = 0
+        CType(FindControl(Me, "chkWtLoss" & n), CheckBox).CheckState = System.Windows.Forms.CheckState.Checked
+        FindControl(Me, "txtPartRate" & n).Text = "50"
+        FindControl(Me, "txtIntnCopay" & n).Text = "0"
+        FindControl(Me, "txtYrsEffect" & n).Text = "20"
+        FindControl(Me, "txtYrsCost" & n).Text = "20"
+        For Each sBox In New String() {"txtWtLoss", "txtWtLossPct", "txtIntnCost", "txtWorkDaysLost"}
+            FindControl(Me, sBox & n & "_1").Text = "0"
+            FindControl(Me, sBox & n & "_2").Text = "0"
+        Next
+        bFullyLoaded = True
+
+        UpdateIntnCalcs(n)
+        Exit Sub
+ErrHandler:
+        bFullyLoaded = True
+        MessageBox.Show(Err.Description, "btnReset_Click Error " & Err.Number.ToString, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Sub
 End Class

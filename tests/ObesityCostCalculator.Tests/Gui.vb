@@ -13,6 +13,7 @@ Friend Module Gui
         For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
             f.Dispose()
         Next
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         dsObesity = New DataSet
         dsObesity.ReadXml(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ObesityCostCalculatorData.xml"), XmlReadMode.Auto)
     End Sub
@@ -20,6 +21,13 @@ Friend Module Gui
     Public Sub Leave(ByVal ctl As Control)
         GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, New Object() {EventArgs.Empty})
     End Sub
+
+    ''' <summary>Types one character; True when the box refused it.</summary>
+    Public Function Refused(ByVal ctl As Control, ByVal c As Char) As Boolean
+        Dim e As New KeyPressEventArgs(c)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, New Object() {e})
+        Return e.Handled
+    End Function
 
     Public Sub Enter(ByVal txt As TextBox, ByVal sValue As String)
         txt.Text = sValue
