@@ -1584,7 +1584,7 @@ Partial Class frmOutput
         Me.btnSaveInputs.TabIndex = 2
         Me.btnSaveInputs.Text = "Save Inputs to .occ File"
         'dlgSaveIn
-        Me.dlgSaveIn.DefaultExt = "OCC"
+        Me.dlgSaveIn.DefaultExt = "occ"
         Me.dlgSaveIn.Filter = "Obesity Cost Calculator Files (*.occ)|*.occ|All Files|*.*"
         Me.dlgSaveIn.Title = "Save Inputs"
         'dlgSaveOut
