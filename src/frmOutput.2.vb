@@ -128,7 +128,7 @@ ErrHandler:
 		On Error GoTo ErrHandler
 		Dim dlgPreview As New System.Windows.Forms.PrintPreviewDialog
 		dlgPreview.Document = New PrintHandler(lvwInputs, lvwCosts, BuildBenefitsList())
-		dlgPreview.WindowState = FormWindowState.Maximized
+		dlgPreview.Bounds = Screen.PrimaryScreen.WorkingArea
 		dlgPreview.ShowDialog()
 		Exit Sub
 ErrHandler:
