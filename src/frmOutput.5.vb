@@ -397,6 +397,9 @@ ErrHandler:
                         ' One '.' and one ',' are allowed each.
                         If CType(sender, TextBox).Text.IndexOf(e.KeyChar) = -1 Then Exit Sub
 
+                    Case Chr(10), Chr(9)
+                        Exit Sub
+
                     Case Chr(8), Chr(22), Chr(24), Chr(3)
                         ' Allow BACKSPACE, CTRL+V, CTRL+X, and CTRL+C.
                         Exit Sub
