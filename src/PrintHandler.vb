@@ -45,6 +45,11 @@ Public Class PrintHandler
             ' larger, so an 8 pt base gives 10 pt titles, matching the Arial defaults in
             ' BeginPrint.
             fntPrintFont = Value
+            If fntPrintFontBold IsNot Nothing Then fntPrintFontBold.Dispose()
+            If fntPrintFontItalic IsNot Nothing Then fntPrintFontItalic.Dispose()
+            If fntPrintFontTableHeader IsNot Nothing Then fntPrintFontTableHeader.Dispose()
+            If fntPrintFontTitle IsNot Nothing Then fntPrintFontTitle.Dispose()
+            If fntPrintFontPageTitle IsNot Nothing Then fntPrintFontPageTitle.Dispose()
             fntPrintFontBold = New Font(Value.FontFamily.Name, Value.Size, FontStyle.Bold)
             fntPrintFontItalic = New Font(Value.FontFamily.Name, Value.Size, FontStyle.Italic)
             fntPrintFontTableHeader = New Font(fntPrintFont.FontFamily.Name, fntPrintFont.Size, FontStyle.Bold)
@@ -142,8 +147,11 @@ Public Class PrintHandler
         ' Errors are ignored so that disposing before any font was created does not throw.
         On Error Resume Next
         fntPrintFont.Dispose()
+        fntPrintFontBold.Dispose()
+        fntPrintFontItalic.Dispose()
         fntPrintFontTableHeader.Dispose()
         fntPrintFontTitle.Dispose()
+        fntPrintFontPageTitle.Dispose()
     End Sub
 
     Private Sub PrintListView(ByVal lvwSource As ListView, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
@@ -290,11 +298,13 @@ Public Class PrintHandler
                             ss = item.Text
                             fontCurr = item.Font
                         Else
-                            ' When a row has fewer subitems than columns, ss and fontCurr keep
-                            ' the values from the previous cell.
+                            ' When a row has fewer subitems than columns, the missing cells
+                            ' print blank.
                             If col.Index < item.SubItems.Count Then
                                 ss = item.SubItems(col.Index).Text
                                 fontCurr = item.SubItems(col.Index).Font
+                            Else
+                                ss = ""
                             End If
                             brushFont = Brushes.Black
                         End If
@@ -335,11 +345,11 @@ Public Class PrintHandler
 
         ' Print the footer
         nY = CType(fY + (nY + 1) * fh, Integer)
-        If (lvwSource.Text = "Input Summary") Then
+        If (lvwSource?.Text = "Input Summary") Then
             gr.DrawString("Unless otherwise specified, italicized inputs have been estimated by the calculator using industry-specific averages.", fntPrintFont, Brushes.Black, e.MarginBounds.Left, nY)
             gr.DrawString("Prevalence estimates based on data from NHIS, BRFSS and NHANES.  Compensation estimates based on CPS and NHIS.*", fntPrintFont, Brushes.Black, e.MarginBounds.Left, nY + System.Convert.ToInt32(1 * fh))
             nY += 3 * System.Convert.ToInt32(fh)
-        ElseIf (lvwSource.Text = "Estimated Annual Costs") Then
+        ElseIf (lvwSource?.Text = "Estimated Annual Costs") Then
 
             gr.DrawString("High-BMI attributable cost estimates represent the expected additional costs per year due to overweight and obesity (2007 $).", fntPrintFont, Brushes.Black, e.MarginBounds.Left, nY)
             gr.DrawString("Cost estimates based on data from NHIS and MEPS. All costs of high BMI are assumed to accrue to employers. Actual costs may be ", _
@@ -351,8 +361,8 @@ Public Class PrintHandler
         End If
         ' The notes heading is printed on every page except the intervention table page. That
         ' page has no notes of its own.
-        If lvwSource.Text <> "Intervention Module" Then gr.DrawString("*Notes:", fntPrintFont, Brushes.Black, e.MarginBounds.Left, nY)
-        If lvwSource.Text = "Input Summary" Then
+        If lvwSource?.Text <> "Intervention Module" Then gr.DrawString("*Notes:", fntPrintFont, Brushes.Black, e.MarginBounds.Left, nY)
+        If lvwSource?.Text = "Input Summary" Then
             gr.DrawString("+ NHIS = National Health Interview Survey", fntPrintFont, _
             Brushes.Black, e.MarginBounds.Left + 5, nY + System.Convert.ToInt32(1 * fh))
             gr.DrawString("+ BRFSS = Behavioral Risk Factor Surveillance System", fntPrintFont, _
@@ -362,13 +372,13 @@ Public Class PrintHandler
             gr.DrawString("+ CPS = Current Population Survey", fntPrintFont, _
             Brushes.Black, e.MarginBounds.Left + 5, nY + System.Convert.ToInt32(4 * fh))
             nY += 4 * System.Convert.ToInt32(fh)
-        ElseIf lvwSource.Text = "Estimated Annual Costs" Then
+        ElseIf lvwSource?.Text = "Estimated Annual Costs" Then
             gr.DrawString("+ Figures represent estimated costs to employers/insurers due to obesity.  Actual costs may be higher or lower than those presented.", fntPrintFont, _
             Brushes.Black, e.MarginBounds.Left + 5, nY + System.Convert.ToInt32(1 * fh))
             gr.DrawString("+ These costs may be larger than potential savings because not all obesity-related conditions may be reversible.", fntPrintFont, _
             Brushes.Black, e.MarginBounds.Left + 5, nY + System.Convert.ToInt32(2 * fh))
             nY += 4 * System.Convert.ToInt32(fh)
-        ElseIf lvwSource.Text = "Intervention Module (cont'd)" Then
+        ElseIf lvwSource?.Text = "Intervention Module (cont'd)" Then
             gr.DrawString("+ Target population: overwt = overweight, ob = obese", fntPrintFont, _
             Brushes.Black, e.MarginBounds.Left + 5, nY + System.Convert.ToInt32(1 * fh))
             gr.DrawString("+ Expected participation rate: Share of the target population likely to participate in the intervention. For example, if the target population is Obese 3,", fntPrintFont, _
@@ -412,6 +422,9 @@ Public Class PrintHandler
         nTextH = CType(gr.MeasureString("Page " & nCurrPage.ToString, fntPrintFont).Width, Integer)
         gr.DrawString("Page " & nCurrPage.ToString, fntPrintFont, Brushes.Black, _
          CType((e.PageBounds.Width - nTextH) / 2, Integer), nTextY)
+        sFrmL.Dispose()
+        sFrmC.Dispose()
+        sFrmR.Dispose()
     End Sub
 
 End Class

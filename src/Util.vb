@@ -30,10 +30,10 @@ Module Util
         If File.Exists(sDataFile) Then
             'Open ObesityCostCalculatorData.enc
             Try
-                ' Any load error is swallowed here, so dsObesity holds whatever ReadXml managed to
-                ' read before the failure.
                 LoadEncryptedDataset(dsObesity, sDataFile, sEncKey, sEncIV)
             Catch eX As Exception
+                MessageBox.Show("Unable to load data files", "File Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Exit Sub
             End Try
         Else
             'For debugging
@@ -563,6 +563,7 @@ ErrorHandler:
             'Open the output file
             foutstream = New FileStream(sOutFile, FileMode.Create, FileAccess.Write)
         Catch eX As Exception
+            finStream.Close()
             Throw New Exception(eX.Message, eX)
         End Try
 
@@ -578,6 +579,8 @@ ErrorHandler:
             'Create the encryption container for that output file
             cs = New CryptoStream(foutstream, rijndael.CreateEncryptor(keyBytes, ivBytes), CryptoStreamMode.Write)
         Catch eX As Exception
+            finStream.Close()
+            foutstream.Close()
             Throw New Exception(eX.Message, eX)
         End Try
 
@@ -619,6 +622,7 @@ ErrorHandler:
             'Open the file that will contain the decrypted file
             foutstream = New FileStream(sOutFile, FileMode.Create, FileAccess.Write)
         Catch eX As Exception
+            finStream.Close()
             Throw New Exception(eX.Message, eX)
         End Try
 
@@ -634,6 +638,8 @@ ErrorHandler:
             'Create the input file decryption container
             cs = New CryptoStream(foutstream, rijndael.CreateDecryptor(keyBytes, ivBytes), CryptoStreamMode.Write)
         Catch eX As Exception
+            finStream.Close()
+            foutstream.Close()
             Throw New Exception(eX.Message, eX)
         End Try
 

@@ -199,15 +199,6 @@ ErrHandler:
         Dim i As Integer, lObeseSum1 As Long, lObeseSum2 As Long
         Dim lObeseSum3 As Long, lOWSum As Long, lECSum As Long
 
-        'Save the form input to global variables
-        dsObesity.Tables("InObeseCountPick").Rows(1).Item(1) = nOCPick
-        ' When obese counts are entered, the saved employee pick is 0.
-        If nOCPick = 0 Then
-            dsObesity.Tables("InEmpCountPick").Rows(1).Item(1) = nECPick
-        Else
-            dsObesity.Tables("InEmpCountPick").Rows(1).Item(1) = 0
-        End If
-
 
         'Create local variables
         For i = 1 To 9
@@ -244,6 +235,15 @@ ErrHandler:
         If nOCPick <> 0 And lECSum < (lObeseSum1 + lObeseSum2 + lObeseSum3 + lOWSum) Then
             MsgBox("You entered fewer total employees than obese or overweight employees.  Please correct this error and try saving again.", MsgBoxStyle.OkOnly, "Error!")
             Exit Sub
+        End If
+
+        'Save the form input to global variables
+        dsObesity.Tables("InObeseCountPick").Rows(1).Item(1) = nOCPick
+        ' When obese counts are entered, the saved employee pick is 0.
+        If nOCPick = 0 Then
+            dsObesity.Tables("InEmpCountPick").Rows(1).Item(1) = nECPick
+        Else
+            dsObesity.Tables("InEmpCountPick").Rows(1).Item(1) = 0
         End If
 
         'Save the form input to the datasets.
@@ -941,7 +941,7 @@ ErrHandler:
             If txtECCount1.TextLength > 9 Then
                 MsgBox("The calculator cannot accept values for this field that are 10 digits or larger.  If you want to calculate costs for 1 billion or more employees in a category, enter a scaled back number (e.g., divided by 1,000) and adjust your results accordingly (e.g. multiply final costs by 1,000).", MsgBoxStyle.Critical, "Number overflow problem")
                 txtECCount1.Text = "0"
-                Exit Sub
+                lECCounts(nECRowNum) = 0
             Else
                 lECCounts(nECRowNum) = SafeStrToLng(txtECCount1.Text)
             End If
@@ -961,7 +961,7 @@ ErrHandler:
             If txtECCount2.TextLength > 9 Then
                 MsgBox("The calculator cannot accept values for this field that are 10 digits or larger.  If you want to calculate costs for 1 billion or more employees in a category, enter a scaled back number (e.g., divided by 1,000) and adjust your results accordingly (e.g. multiply final costs by 1,000).", MsgBoxStyle.Critical, "Number overflow problem")
                 txtECCount2.Text = "0"
-                Exit Sub
+                lECCounts(nECRowNum + 1) = 0
             Else
                 lECCounts(nECRowNum + 1) = SafeStrToLng(txtECCount2.Text)
             End If
@@ -980,7 +980,7 @@ ErrHandler:
             If txtECCount3.TextLength > 9 Then
                 MsgBox("The calculator cannot accept values for this field that are 10 digits or larger.  If you want to calculate costs for 1 billion or more employees in a category, enter a scaled back number (e.g., divided by 1,000) and adjust your results accordingly (e.g. multiply final costs by 1,000).", MsgBoxStyle.Critical, "Number overflow problem")
                 txtECCount3.Text = "0"
-                Exit Sub
+                lECCounts(nECRowNum + 2) = 0
             Else
                 lECCounts(nECRowNum + 2) = SafeStrToLng(txtECCount3.Text)
             End If
@@ -999,7 +999,7 @@ ErrHandler:
             If txtECCount4.TextLength > 9 Then
                 MsgBox("The calculator cannot accept values for this field that are 10 digits or larger.  If you want to calculate costs for 1 billion or more employees in a category, enter a scaled back number (e.g., divided by 1,000) and adjust your results accordingly (e.g. multiply final costs by 1,000).", MsgBoxStyle.Critical, "Number overflow problem")
                 txtECCount4.Text = "0"
-                Exit Sub
+                lECCounts(nECRowNum + 3) = 0
             Else
                 lECCounts(nECRowNum + 3) = SafeStrToLng(txtECCount4.Text)
             End If

@@ -443,8 +443,8 @@ Partial Friend Class frmOutput
 		L07 = WorkLossCost(dsObesity.Tables("InCounts_Ob3"), dsObesity.Tables("TableWorkLoss_Ob3"))
 		AddCostItem("Total annual work loss costs attributable to high BMI*", "$" & FormatNumber(CLng(L04 / 100) * 100, 0), "$" & FormatNumber(CLng(L05 / 100) * 100, 0), "$" & FormatNumber(CLng(L06 / 100) * 100, 0), "$" & FormatNumber(CLng(L07 / 100) * 100, 0), "$" & FormatNumber(CLng((L05 + L06 + L07 + L04) / 100) * 100, 0), True)
 		' The same zero guard as for medical costs applies here.
-		If L09 + L10 + L11 + L08 > 0 Then
-			AddCostItem("  [% of total costs across BMI groups]", "[" & FormatNumber((L08 / (L09 + L10 + L11 + L08)) * 100, 0) & "%]", "[" & FormatNumber((L09 / (L09 + L10 + L11 + L08)) * 100, 0) & "%]", "[" & FormatNumber((L10 / (L09 + L10 + L11 + L08)) * 100, 0) & "%]", "[" & FormatNumber((L11 / (L09 + L10 + L11 + L08)) * 100, 0) & "%]", "[100%]", False)
+		If L05 + L06 + L07 + L04 > 0 Then
+			AddCostItem("  [% of total costs across BMI groups]", "[" & FormatNumber((L04 / (L05 + L06 + L07 + L04)) * 100, 0) & "%]", "[" & FormatNumber((L05 / (L05 + L06 + L07 + L04)) * 100, 0) & "%]", "[" & FormatNumber((L06 / (L05 + L06 + L07 + L04)) * 100, 0) & "%]", "[" & FormatNumber((L07 / (L05 + L06 + L07 + L04)) * 100, 0) & "%]", "[100%]", False)
 		Else
 			AddCostItem("  [% of total costs across BMI groups]", "[0%]", "[0%]", "[0%]", "[0%]", "[100%]", False)
 		End If

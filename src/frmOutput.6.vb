@@ -677,16 +677,16 @@ ErrorHandler:
             Else
                 If sngBMI(i) < 40 Then
                     If (sngBMI(i) - sngLostWtBMI(i) - 18) * 2 >= 0 Then
-                        NonDM(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) = BenNum(i)
-                        ValueW(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) = BenNum(i)
+                        NonDM(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) = NonDM(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) + BenNum(i)
+                        ValueW(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) = ValueW(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) + BenNum(i)
                     Else
                         NonDM(0) = (NonDM(0) + BenNum(i))
                         ValueW(0) = (ValueW(0) + BenNum(i))
                     End If
                 Else
                     If (sngBMI(i) - sngLostWtBMI(i) - 18) * 2 >= 0 Then
-                        NonDM(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) = BenNum(i)
-                        ValueA(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) = BenNum(i)
+                        NonDM(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) = NonDM(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) + BenNum(i)
+                        ValueA(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) = ValueA(CInt((sngBMI(i) - sngLostWtBMI(i) - 18) * 2)) + BenNum(i)
                     Else
                         NonDM(0) = (NonDM(0) + BenNum(i))
                         ValueA(0) = (ValueA(0) + BenNum(i))

@@ -88,10 +88,9 @@ ErrHandler:
             '-- Get the file name used to load the inputs
             sInputsFileName = dlgOpen.FileName
 
-            ' The extension check is case-sensitive, so a name ending in .OCC is refused here.
             On Error GoTo ErrHandler
             '-- If it ends with .occ, load the inputs from sInputsFileName
-            If sInputsFileName.EndsWith(".occ") Then
+            If sInputsFileName.EndsWith(".occ", StringComparison.OrdinalIgnoreCase) Then
 
                 ' When LoadInputs returns False, no message is shown here.
                 If LoadInputs(sInputsFileName) Then

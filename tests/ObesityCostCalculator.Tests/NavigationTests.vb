@@ -19,6 +19,31 @@ Public Class NavigationTests
     End Sub
 
     <Fact>
+    Public Sub Start_WithAnUnreadableDataFile_SaysSoAndStops()
+        Dim sEnc As String = Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), "ObesityCostCalculatorData.enc")
+        Dim bWelcome As Boolean = False
+        File.WriteAllBytes(sEnc, New Byte(63) {})
+        dsObesity = Nothing
+        Using dlg As New Dialogs("OK"), tmr As New Timer With {.Interval = 100}
+            ' Ends the program's message loop if it gets as far as the welcome window.
+            AddHandler tmr.Tick, Sub()
+                                     If Shown("frmWelcome") IsNot Nothing Then
+                                         bWelcome = True
+                                         Shown("frmWelcome").Close()
+                                     End If
+                                 End Sub
+            tmr.Start()
+            Try
+                Util.Main()
+            Finally
+                File.Delete(sEnc)
+            End Try
+            Assert.Equal({"File Error: Unable to load data files"}, dlg.Seen)
+        End Using
+        Assert.False(bWelcome)
+    End Sub
+
+    <Fact>
     Public Sub Intro_OpensFromSwitchboard_AndReturns()
         frmSwitchboard.DefInstance.Show()
         frmSwitchboard.DefInstance.btnViewIntro.PerformClick()

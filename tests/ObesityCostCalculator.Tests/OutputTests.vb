@@ -53,6 +53,31 @@ Public Class OutputTests
     End Sub
 
     <Fact>
+    Public Sub Report_PrintsWithoutAnInterventionList_AndLeavesMissingCellsBlank()
+        Dim pages As Byte()() = {Nothing, Nothing}
+        For n As Integer = 0 To 1
+            Dim lvw As New ListView
+            For c As Integer = 0 To 5
+                lvw.Columns.Add("Column " & c)
+            Next
+            Dim row As ListViewItem = lvw.Items.Add("Total")
+            row.SubItems.Add("$5")
+            ' The second list's row has its missing cells, empty.
+            If n = 1 Then row.SubItems.AddRange({"", "", "", ""})
+            Dim doc As New PrintHandler(frm.lvwInputs, lvw, Nothing) With {.Title = "Report"}
+            Dim preview As New PreviewPrintController
+            doc.PrintController = preview
+            doc.Print()
+            Assert.Equal(4, preview.GetPreviewPageInfo().Length)
+            Using ms As New MemoryStream
+                preview.GetPreviewPageInfo()(1).Image.Save(ms, Drawing.Imaging.ImageFormat.Png)
+                pages(n) = ms.ToArray()
+            End Using
+        Next
+        Assert.Equal(pages(1), pages(0))
+    End Sub
+
+    <Fact>
     Public Sub SaveInputs_ThenClearAndLoad_BringsTheSameInputsAndCostsBack()
         Dim sFile As String = Path.Combine(sDir, "inputs")
         File.Delete(sFile & ".occ")

@@ -71,6 +71,35 @@ Public Class WizardTests
     End Sub
 
     <Fact>
+    Public Sub WorkLossShares_AreSharesOfDollars_NotOfDays()
+        Using dlg As New Dialogs
+            PickIndustryAndState()
+            With frmCounts.DefInstance
+                .lstOCOption.SelectedIndex = 2
+                Enter(.txtOCCount_Ob1_1, "50")
+                Enter(.txtOCCount_OW_2, "50")
+                Enter(.txtECCountEmpty, "500")
+                .btnSave.PerformClick()
+            End With
+            With frmWageBen.DefInstance
+                .lstHWOption.SelectedIndex = 2
+                .lstPBOption.SelectedIndex = 1
+                Enter(.txtHWReportCount1a, "10")
+                Enter(.txtHWReportCount1b, "10")
+                Enter(.txtHWReportCount2a, "30")
+                Enter(.txtHWReportCount2b, "30")
+                Enter(.txtPBReportCount1, "60")
+                .btnSave.PerformClick()
+            End With
+            Assert.Empty(dlg.Seen)
+        End Using
+        ' 25 overweight women's days at three times the men's pay cost what 75 obese 1 men's days do.
+        Dim shares As ListViewItem = frmOutput.DefInstance.lvwCosts.Items(4)
+        Assert.Equal("  25 days", frmOutput.DefInstance.lvwCosts.Items(5).SubItems(1).Text)
+        Assert.Equal({"[50%]", "[50%]", "[0%]", "[0%]"}, {shares.SubItems(1).Text, shares.SubItems(2).Text, shares.SubItems(3).Text, shares.SubItems(4).Text})
+    End Sub
+
+    <Fact>
     Public Sub DontKnowCounts_AreEstimatedFromIndustryOrStatePrevalence()
         Using dlg As New Dialogs
             PickIndustryAndState()
