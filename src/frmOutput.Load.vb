@@ -9,18 +9,17 @@ Partial Friend Class frmOutput
 		' is then left unset, and neither scenario is calculated.
 		On Error GoTo ErrHandler
 		
-		' Default is a keyword, so it needs the brackets.
-		Dim PickByCat, [Default] As Boolean
-		Dim dtCounts_Ob1, dtCounts_Ob2, dtCounts_Ob3, dtCounts_OW As DataTable
-		Dim dtListCategories, dtListIndustries, dtListStates As DataTable
+		Dim PickByCat, bWageOnly As Boolean
+		Dim dtListIndustries, dtListStates As DataTable
 		Dim I As Integer
-		Dim L01, L02, L02b, L03, L04, L05, L06, L07, L08 As Long
-		Dim L09, L10, L11, L12, L13, L14, L15 As Long
-		Dim lCountOW(), lCountObX() As Long
-		Dim intEmpNumbersOW() As Integer
+		Dim lMedCost_OW, lMedCost_Ob1, lMedCost_Ob2, lMedCost_Ob3 As Long
+		Dim lWorkLossCost_OW, lWorkLossCost_Ob1, lWorkLossCost_Ob2, lWorkLossCost_Ob3 As Long
+		Dim lWorkLossDays_OW, lWorkLossDays_Ob1, lWorkLossDays_Ob2, lWorkLossDays_Ob3 As Long
+		Dim lTotalCost_OW, lTotalCost_Ob1, lTotalCost_Ob2, lTotalCost_Ob3 As Long
+		Dim lEmpCountByCat(), lHighBMICountByCat() As Long
+		Dim intEmpCountsByBMI() As Integer
 		Dim nHourlyWagePick, nEmpCountPick, nPercentBenefitsPick As Integer
 		Dim nIndustry, nState As Integer
-		Dim sngBenefitsMult As Single
 		Dim nTargetPop1, nTargetPop2, nCBAUnit1, nCBAUnit2 As Integer
 		Dim nCostUnit1, nCostUnit2 As Integer
 		Dim sngScen1IntnPartRate, sngScen2IntnPartRate As Single
@@ -38,14 +37,9 @@ Partial Friend Class frmOutput
 		' An empty ListPrevSource means no source note row is added.
 		ListPrevSource = ""
 		
-		dtListCategories = dsObesity.Tables("ListCategories")
-		
-		' Every single-value input is read from row 1, column 1 of its table. The benefits
-		' multiplier is stored as a percentage, so 30 becomes 0.3.
-		sngBenefitsMult = CSng(dsObesity.Tables("InBenefitsMult").Rows(1)(1) / 100)
-		
-		' The industry name for this index is read from row nIndustry + 1 of the list table. The
-		' state name is found the same way.
+		' Every single-value input is read from row 1, column 1 of its table. The industry name
+		' for this index is read from row nIndustry + 1 of the list table. The state name is found
+		' the same way.
 		nIndustry = CInt(dsObesity.Tables("InIndustry").Rows(1)(1))
 		dtListIndustries = dsObesity.Tables("ListIndustries")
 		
@@ -56,11 +50,6 @@ Partial Friend Class frmOutput
 		nEmpCountPick = CInt(dsObesity.Tables("InEmpCountPick").Rows(1)(1))
 		nHourlyWagePick = CInt(dsObesity.Tables("InHourlyWagePick").Rows(1)(1))
 		nPercentBenefitsPick = CInt(dsObesity.Tables("InBenefitsPercentPick").Rows(1)(1))
-		
-		dtCounts_Ob1 = dsObesity.Tables("InCounts_Ob1")
-		dtCounts_Ob2 = dsObesity.Tables("InCounts_Ob2")
-		dtCounts_Ob3 = dsObesity.Tables("InCounts_Ob3")
-		dtCounts_OW = dsObesity.Tables("InCounts_OW")
 		
 		lEmpCountTotal = CLng(dsObesity.Tables("InEmpCountTotal").Rows(1)(1))
 		lObeseCountTotal_Ob1 = CLng(dsObesity.Tables("InCountTotal_Ob1").Rows(1)(1))
@@ -159,96 +148,96 @@ Partial Friend Class frmOutput
 		
 		AddBlankInputRow()
 		
-		ReDim intEmpNumbersOW(4)
+		ReDim intEmpCountsByBMI(4)
 		' Each higher BMI group's count is the sum over the four category columns of its counts
 		' table.
-		intEmpNumbersOW(1) = CInt(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0))
-		intEmpNumbersOW(2) = CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0))
-		intEmpNumbersOW(3) = CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0))
-		intEmpNumbersOW(4) = CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0))
+		intEmpCountsByBMI(1) = CInt(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0))
+		intEmpCountsByBMI(2) = CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0))
+		intEmpCountsByBMI(3) = CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0))
+		intEmpCountsByBMI(4) = CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0))
 		' BMI <25 is not read from a table; it is whatever remains of the total. Example: 1,000
 		' employees with 300, 150, 60 and 40 in the higher groups leaves 450. Index 0 is BMI <25,
 		' and indexes 1 to 4 follow the column headers above.
-		intEmpNumbersOW(0) = lEmpCountTotal - (intEmpNumbersOW(1) + intEmpNumbersOW(2) + intEmpNumbersOW(3) + intEmpNumbersOW(4))
+		intEmpCountsByBMI(0) = lEmpCountTotal - (intEmpCountsByBMI(1) + intEmpCountsByBMI(2) + intEmpCountsByBMI(3) + intEmpCountsByBMI(4))
 		
-		AddInputItem("Total", FormatNumber(intEmpNumbersOW(0), 0), FormatNumber(intEmpNumbersOW(1), 0), FormatNumber(intEmpNumbersOW(2), 0), FormatNumber(intEmpNumbersOW(3), 0), FormatNumber(intEmpNumbersOW(4), 0), FormatNumbers(lEmpCountTotal, "None"), PickByCat)
+		AddInputItem("Total", FormatNumber(intEmpCountsByBMI(0), 0), FormatNumber(intEmpCountsByBMI(1), 0), FormatNumber(intEmpCountsByBMI(2), 0), FormatNumber(intEmpCountsByBMI(3), 0), FormatNumber(intEmpCountsByBMI(4), 0), FormatNumbers(lEmpCountTotal, "None"), PickByCat)
 		
 		' These shares are of all employees, and the last column is always shown as 100%.
-		AddInputItem("  [% across BMI groups]", "[" & FormatPercent(intEmpNumbersOW(0) / lEmpCountTotal, 0) & "]", "[" & FormatPercent(intEmpNumbersOW(1) / lEmpCountTotal, 0) & "]", "[" & FormatPercent(intEmpNumbersOW(2) / lEmpCountTotal, 0) & "]", "[" & FormatPercent(intEmpNumbersOW(3) / lEmpCountTotal, 0) & "]", "[" & FormatPercent(intEmpNumbersOW(4) / lEmpCountTotal, 0) & "]", "[100%]", PickByCat)
+		AddInputItem("  [% across BMI groups]", "[" & FormatPercent(intEmpCountsByBMI(0) / lEmpCountTotal, 0) & "]", "[" & FormatPercent(intEmpCountsByBMI(1) / lEmpCountTotal, 0) & "]", "[" & FormatPercent(intEmpCountsByBMI(2) / lEmpCountTotal, 0) & "]", "[" & FormatPercent(intEmpCountsByBMI(3) / lEmpCountTotal, 0) & "]", "[" & FormatPercent(intEmpCountsByBMI(4) / lEmpCountTotal, 0) & "]", "[100%]", PickByCat)
 		
 		AddBlankInputRow()
 		
-		ReDim lCountOW(4)
+		ReDim lEmpCountByCat(4)
 		
 		'Number of employees by BMI group (categories only according to num of categories picked)
 		'NOTE: to add more fields (for more categories), you would make the array above bigger and edit the code below
 		
-		lCountOW(0) = lEmpCountTotal
+		lEmpCountByCat(0) = lEmpCountTotal
 		
 		For I = 1 To 4
-			lCountOW(I) = 0
+			lEmpCountByCat(I) = 0
 		Next I
 		
 		' Category totals exist only when counts are by category. With one category, or counts not
 		' by category, indexes 1 to 4 stay 0. Picks 2 and 3 fill two categories, and pick 4 fills
 		' all four.
 		If (nObeseCountPick > 1 And PickByCat) Then
-			lCountOW(1) = GetNumbers1(nObeseCountPick, "InEmpCounts", "n/a", False)
-			lCountOW(2) = GetNumbers2(nObeseCountPick, "InEmpCounts", "n/a", 0)
+			lEmpCountByCat(1) = GetNumbers1(nObeseCountPick, "InEmpCounts", "n/a", False)
+			lEmpCountByCat(2) = GetNumbers2(nObeseCountPick, "InEmpCounts", "n/a", 0)
 			If (nObeseCountPick = 4) Then
-				lCountOW(3) = GetNumbers3(nObeseCountPick, "InEmpCounts", "n/a", 0)
-				lCountOW(4) = GetNumbers4(nObeseCountPick, "InEmpCounts", "n/a", 0)
+				lEmpCountByCat(3) = GetNumbers3(nObeseCountPick, "InEmpCounts", "n/a", 0)
+				lEmpCountByCat(4) = GetNumbers4(nObeseCountPick, "InEmpCounts", "n/a", 0)
 			End If
 		End If
 		
-		ReDim lCountObX(3)
+		ReDim lHighBMICountByCat(3)
 		
-		' lCountObX holds each category's high-BMI headcount summed over the four BMI groups. It
-		' later weights the benefit percentages.
-		lCountObX(0) = CInt(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False))
+		' lHighBMICountByCat holds each category's high-BMI headcount summed over the four BMI
+		' groups. It later weights the benefit percentages.
+		lHighBMICountByCat(0) = CInt(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False))
 		
 		If nObeseCountPick > 1 Then
-			lCountObX(1) = CInt(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0))
+			lHighBMICountByCat(1) = CInt(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0))
 			If nObeseCountPick = 4 Then
-				lCountObX(2) = CInt(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0))
-				lCountObX(3) = CInt(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0))
+				lHighBMICountByCat(2) = CInt(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0))
+				lHighBMICountByCat(3) = CInt(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0))
 			End If
 		End If
 		If nObeseCountPick > 1 Then
 			' The first column is the category total minus its high-BMI employees, which is its
 			' BMI <25 count. Without category totals it shows "--".
-			AddInputItem(GetCategory1(nObeseCountPick), IIf(PickByCat, FormatNumber(lCountOW(1) - (CInt(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False))), 0), "--"), FormatNumber(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False), 0), FormatNumber(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False), 0), FormatNumber(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False), 0), FormatNumber(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False), 0), IIf(PickByCat, FormatNumber(lCountOW(1), 0), "--"), PickByCat)
+			AddInputItem(GetCategory1(nObeseCountPick), IIf(PickByCat, FormatNumber(lEmpCountByCat(1) - (CInt(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False))), 0), "--"), FormatNumber(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False), 0), FormatNumber(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False), 0), FormatNumber(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False), 0), FormatNumber(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False), 0), IIf(PickByCat, FormatNumber(lEmpCountByCat(1), 0), "--"), PickByCat)
 			
 			If (PickByCat) Then
 				' A share row needs a positive category total as its divisor, so it is left out
 				' when that total is 0.
-				If lCountOW(1) > 0 Then
-					AddInputItem("  [% across BMI groups]", "[" & FormatPercent((lCountOW(1) - (CInt(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False)))) / lCountOW(1), 0) & "]", "[" & FormatPercent(CInt(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False)) / lCountOW(1), 0) & "]", "[" & FormatPercent(CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False)) / lCountOW(1), 0) & "]", "[" & FormatPercent(CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False)) / lCountOW(1), 0) & "]", "[" & FormatPercent(CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False)) / lCountOW(1), 0) & "]", "[100%]", PickByCat)
+				If lEmpCountByCat(1) > 0 Then
+					AddInputItem("  [% across BMI groups]", "[" & FormatPercent((lEmpCountByCat(1) - (CInt(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False)) + CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False)))) / lEmpCountByCat(1), 0) & "]", "[" & FormatPercent(CInt(GetNumbers1(nObeseCountPick, "InCounts_OW", "n/a", False)) / lEmpCountByCat(1), 0) & "]", "[" & FormatPercent(CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob1", "n/a", False)) / lEmpCountByCat(1), 0) & "]", "[" & FormatPercent(CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob2", "n/a", False)) / lEmpCountByCat(1), 0) & "]", "[" & FormatPercent(CInt(GetNumbers1(nObeseCountPick, "InCounts_Ob3", "n/a", False)) / lEmpCountByCat(1), 0) & "]", "[100%]", PickByCat)
 				End If
 			End If
 			
-			AddInputItem(GetCategory2(nObeseCountPick), IIf(PickByCat, FormatNumber(lCountOW(2) - (CInt(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0))), 0), "--"), FormatNumber(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0), 0), FormatNumber(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0), 0), FormatNumber(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0), 0), FormatNumber(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0), 0), IIf(PickByCat, FormatNumber(lCountOW(2), 0), "--"), PickByCat)
+			AddInputItem(GetCategory2(nObeseCountPick), IIf(PickByCat, FormatNumber(lEmpCountByCat(2) - (CInt(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0))), 0), "--"), FormatNumber(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0), 0), FormatNumber(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0), 0), FormatNumber(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0), 0), FormatNumber(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0), 0), IIf(PickByCat, FormatNumber(lEmpCountByCat(2), 0), "--"), PickByCat)
 			
-			If lCountOW(2) > 0 Then
+			If lEmpCountByCat(2) > 0 Then
 				If PickByCat Then
-					AddInputItem("  [% across BMI groups]", "[" & FormatPercent((lCountOW(2) - (CInt(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0)))) / lCountOW(2), 0) & "]", "[" & FormatPercent(CInt(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0)) / lCountOW(2), 0) & "]", "[" & FormatPercent(CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) / lCountOW(2), 0) & "]", "[" & FormatPercent(CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) / lCountOW(2), 0) & "]", "[" & FormatPercent(CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0)) / lCountOW(2), 0) & "]", "[100%]", PickByCat)
+					AddInputItem("  [% across BMI groups]", "[" & FormatPercent((lEmpCountByCat(2) - (CInt(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0)))) / lEmpCountByCat(2), 0) & "]", "[" & FormatPercent(CInt(GetNumbers2(nObeseCountPick, "InCounts_OW", "n/a", 0)) / lEmpCountByCat(2), 0) & "]", "[" & FormatPercent(CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) / lEmpCountByCat(2), 0) & "]", "[" & FormatPercent(CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) / lEmpCountByCat(2), 0) & "]", "[" & FormatPercent(CInt(GetNumbers2(nObeseCountPick, "InCounts_Ob3", "n/a", 0)) / lEmpCountByCat(2), 0) & "]", "[100%]", PickByCat)
 				End If
 			End If
 			
 			If nObeseCountPick = 4 Then
-				AddInputItem(GetCategory3(nObeseCountPick), IIf(PickByCat, FormatNumber(lCountOW(3) - (CInt(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0))), 0), "--"), FormatNumber(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0), 0), FormatNumber(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0), 0), FormatNumber(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0), 0), FormatNumber(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0), 0), IIf(PickByCat, FormatNumber(lCountOW(3), 0), "--"), PickByCat)
+				AddInputItem(GetCategory3(nObeseCountPick), IIf(PickByCat, FormatNumber(lEmpCountByCat(3) - (CInt(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0))), 0), "--"), FormatNumber(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0), 0), FormatNumber(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0), 0), FormatNumber(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0), 0), FormatNumber(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0), 0), IIf(PickByCat, FormatNumber(lEmpCountByCat(3), 0), "--"), PickByCat)
 				
-				If lCountOW(3) > 0 Then
+				If lEmpCountByCat(3) > 0 Then
 					If PickByCat Then
-						AddInputItem("  [% across BMI groups]", "[" & FormatPercent((lCountOW(3) - (CInt(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0)))) / lCountOW(3), 0) & "]", "[" & FormatPercent(CInt(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0)) / lCountOW(3), 0) & "]", "[" & FormatPercent(CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) / lCountOW(3), 0) & "]", "[" & FormatPercent(CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) / lCountOW(3), 0) & "]", "[" & FormatPercent(CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0)) / lCountOW(3), 0) & "]", "[100%]", PickByCat)
+						AddInputItem("  [% across BMI groups]", "[" & FormatPercent((lEmpCountByCat(3) - (CInt(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0)))) / lEmpCountByCat(3), 0) & "]", "[" & FormatPercent(CInt(GetNumbers3(nObeseCountPick, "InCounts_OW", "n/a", 0)) / lEmpCountByCat(3), 0) & "]", "[" & FormatPercent(CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) / lEmpCountByCat(3), 0) & "]", "[" & FormatPercent(CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) / lEmpCountByCat(3), 0) & "]", "[" & FormatPercent(CInt(GetNumbers3(nObeseCountPick, "InCounts_Ob3", "n/a", 0)) / lEmpCountByCat(3), 0) & "]", "[100%]", PickByCat)
 					End If
 				End If
 				
-				AddInputItem(GetCategory4(nObeseCountPick), IIf(PickByCat, FormatNumber(lCountOW(4) - (CInt(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0))), 0), "--"), FormatNumber(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0), 0), FormatNumber(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0), 0), FormatNumber(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0), 0), FormatNumber(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0), 0), IIf(PickByCat, FormatNumber(lCountOW(4), 0), "--"), PickByCat)
+				AddInputItem(GetCategory4(nObeseCountPick), IIf(PickByCat, FormatNumber(lEmpCountByCat(4) - (CInt(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0))), 0), "--"), FormatNumber(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0), 0), FormatNumber(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0), 0), FormatNumber(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0), 0), FormatNumber(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0), 0), IIf(PickByCat, FormatNumber(lEmpCountByCat(4), 0), "--"), PickByCat)
 				
-				If lCountOW(4) > 0 Then
+				If lEmpCountByCat(4) > 0 Then
 					If PickByCat Then
-						AddInputItem("  [% across BMI groups]", "[" & FormatPercent((lCountOW(4) - (CInt(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0)))) / lCountOW(4), 0) & "]", "[" & FormatPercent(CInt(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0)) / lCountOW(4), 0) & "]", "[" & FormatPercent(CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) / lCountOW(4), 0) & "]", "[" & FormatPercent(CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) / lCountOW(4), 0) & "]", "[" & FormatPercent(CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0)) / lCountOW(4), 0) & "]", "[100%]", PickByCat)
+						AddInputItem("  [% across BMI groups]", "[" & FormatPercent((lEmpCountByCat(4) - (CInt(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) + CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0)))) / lEmpCountByCat(4), 0) & "]", "[" & FormatPercent(CInt(GetNumbers4(nObeseCountPick, "InCounts_OW", "n/a", 0)) / lEmpCountByCat(4), 0) & "]", "[" & FormatPercent(CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob1", "n/a", 0)) / lEmpCountByCat(4), 0) & "]", "[" & FormatPercent(CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob2", "n/a", 0)) / lEmpCountByCat(4), 0) & "]", "[" & FormatPercent(CInt(GetNumbers4(nObeseCountPick, "InCounts_Ob3", "n/a", 0)) / lEmpCountByCat(4), 0) & "]", "[100%]", PickByCat)
 					End If
 				End If
 			End If
@@ -267,21 +256,21 @@ Partial Friend Class frmOutput
 			'only which will be benefit weighted
 			nHourlyWagePick = nObeseCountPick
 			' PickByCat is reset in each section because each input can be given by category on
-			' its own. [Default] is True for wages without benefits and False for wages plus
+			' its own. bWageOnly is True for wages without benefits and False for wages plus
 			' benefits, and it is passed on to GetNumbers.
 			PickByCat = True
-			[Default] = True
+			bWageOnly = True
 			AddInputItem("Average hourly compensation", "", False)
 			
-			AddInputItem(GetCategory1(nHourlyWagePick), GetNumbers1(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", [Default]), PickByCat)
+			AddInputItem(GetCategory1(nHourlyWagePick), GetNumbers1(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", bWageOnly), PickByCat)
 			
 			If nHourlyWagePick > 1 Then
-				AddInputItem(GetCategory2(nHourlyWagePick), GetNumbers2(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", [Default]), PickByCat)
+				AddInputItem(GetCategory2(nHourlyWagePick), GetNumbers2(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", bWageOnly), PickByCat)
 			End If
 			
 			If nHourlyWagePick = 4 Then
-				AddInputItem(GetCategory3(nHourlyWagePick), GetNumbers3(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", [Default]), PickByCat)
-				AddInputItem(GetCategory4(nHourlyWagePick), GetNumbers4(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", [Default]), PickByCat)
+				AddInputItem(GetCategory3(nHourlyWagePick), GetNumbers3(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", bWageOnly), PickByCat)
+				AddInputItem(GetCategory4(nHourlyWagePick), GetNumbers4(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", bWageOnly), PickByCat)
 			End If
 			
 		Else
@@ -294,34 +283,34 @@ Partial Friend Class frmOutput
 				PickByCat = False
 			End If
 			
-			[Default] = True
+			bWageOnly = True
 			AddInputItem("Average hourly compensation", "", False)
 			
 			AddInputItem("Employees w/o benefits (wages)", "", False)
 			
-			AddInputItem(GetCategory1(nHourlyWagePick), GetNumbers1(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", [Default]), PickByCat)
+			AddInputItem(GetCategory1(nHourlyWagePick), GetNumbers1(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", bWageOnly), PickByCat)
 			
 			If nHourlyWagePick > 1 Then
-				AddInputItem(GetCategory2(nHourlyWagePick), GetNumbers2(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", [Default]), PickByCat)
+				AddInputItem(GetCategory2(nHourlyWagePick), GetNumbers2(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", bWageOnly), PickByCat)
 			End If
 			
 			If nHourlyWagePick = 4 Then
-				AddInputItem(GetCategory3(nHourlyWagePick), GetNumbers3(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", [Default]), PickByCat)
-				AddInputItem(GetCategory4(nHourlyWagePick), GetNumbers4(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", [Default]), PickByCat)
+				AddInputItem(GetCategory3(nHourlyWagePick), GetNumbers3(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", bWageOnly), PickByCat)
+				AddInputItem(GetCategory4(nHourlyWagePick), GetNumbers4(nHourlyWagePick, "InHourlyWagesNoBens", "HourlyWage", bWageOnly), PickByCat)
 			End If
 			
-			[Default] = False
+			bWageOnly = False
 			AddInputItem("Employees w/ benefits (wages + benefits)", "", False)
 			
-			AddInputItem(GetCategory1(nHourlyWagePick), GetNumbers1(nHourlyWagePick, "InBensHourlyWages", "HourlyWage", [Default]), PickByCat)
+			AddInputItem(GetCategory1(nHourlyWagePick), GetNumbers1(nHourlyWagePick, "InBensHourlyWages", "HourlyWage", bWageOnly), PickByCat)
 			
 			If nHourlyWagePick > 1 Then
-				AddInputItem(GetCategory2(nHourlyWagePick), GetNumbers2(nHourlyWagePick, "InBensHourlyWages", "HourlyWage", [Default]), PickByCat)
+				AddInputItem(GetCategory2(nHourlyWagePick), GetNumbers2(nHourlyWagePick, "InBensHourlyWages", "HourlyWage", bWageOnly), PickByCat)
 			End If
 			
 			If nHourlyWagePick = 4 Then
-				AddInputItem(GetCategory3(nHourlyWagePick), GetNumbers3(nHourlyWagePick, "InBensHourlyWages", "HourlyWage", [Default]), PickByCat)
-				AddInputItem(GetCategory4(nHourlyWagePick), GetNumbers4(nHourlyWagePick, "InBensHourlyWages", "HourlyWage", [Default]), PickByCat)
+				AddInputItem(GetCategory3(nHourlyWagePick), GetNumbers3(nHourlyWagePick, "InBensHourlyWages", "HourlyWage", bWageOnly), PickByCat)
+				AddInputItem(GetCategory4(nHourlyWagePick), GetNumbers4(nHourlyWagePick, "InBensHourlyWages", "HourlyWage", bWageOnly), PickByCat)
 			End If
 		End If
 		
@@ -366,33 +355,33 @@ Partial Friend Class frmOutput
 			
 			If nObeseCountPick = 4 Then
 				' When benefits are split two ways but counts four ways, pick 2 merges categories
-				' 1+2 and 3+4. lCountObX(0) must be updated before lCountObX(1) is overwritten,
+				' 1+2 and 3+4. lHighBMICountByCat(0) must be updated before lHighBMICountByCat(1) is overwritten,
 				' because it reads the old value of index 1.
-				lCountObX(0) = lCountObX(0) + lCountObX(1)
-				lCountObX(1) = lCountObX(2) + lCountObX(3)
+				lHighBMICountByCat(0) = lHighBMICountByCat(0) + lHighBMICountByCat(1)
+				lHighBMICountByCat(1) = lHighBMICountByCat(2) + lHighBMICountByCat(3)
 			End If
 			
 			' The overall benefits percentage is weighted by each category's high-BMI headcount.
 			' Example: 80% for 300 employees and 40% for 100 gives (80*300 + 40*100) / 400 = 70.
-			sngPercentBenefitsOverall = (CSng(GetNumbers1(nPercentBenefitsPick, "InBenefitsPercents", "None", False)) * lCountObX(0) + CSng(GetNumbers2(nPercentBenefitsPick, "InBenefitsPercents", "None", 0)) * lCountObX(1)) / (lCountObX(0) + lCountObX(1))
+			sngPercentBenefitsOverall = (CSng(GetNumbers1(nPercentBenefitsPick, "InBenefitsPercents", "None", False)) * lHighBMICountByCat(0) + CSng(GetNumbers2(nPercentBenefitsPick, "InBenefitsPercents", "None", 0)) * lHighBMICountByCat(1)) / (lHighBMICountByCat(0) + lHighBMICountByCat(1))
 			
 		ElseIf (nPercentBenefitsPick = 3) Then
 			
 			If nObeseCountPick = 4 Then
 				' Pick 3 pairs the four count categories the other way round, 1+3 and 2+4. Indexes
 				' 2 and 3 keep their old values afterwards but are not read again.
-				lCountObX(0) = lCountObX(0) + lCountObX(2)
-				lCountObX(1) = lCountObX(1) + lCountObX(3)
+				lHighBMICountByCat(0) = lHighBMICountByCat(0) + lHighBMICountByCat(2)
+				lHighBMICountByCat(1) = lHighBMICountByCat(1) + lHighBMICountByCat(3)
 			End If
 			
-			sngPercentBenefitsOverall = (CSng(GetNumbers1(nPercentBenefitsPick, "InBenefitsPercents", "None", False)) * lCountObX(0) + CSng(GetNumbers2(nPercentBenefitsPick, "InBenefitsPercents", "None", 0)) * lCountObX(1)) / (lCountObX(0) + lCountObX(1))
+			sngPercentBenefitsOverall = (CSng(GetNumbers1(nPercentBenefitsPick, "InBenefitsPercents", "None", False)) * lHighBMICountByCat(0) + CSng(GetNumbers2(nPercentBenefitsPick, "InBenefitsPercents", "None", 0)) * lHighBMICountByCat(1)) / (lHighBMICountByCat(0) + lHighBMICountByCat(1))
 			
 		Else
 			
 			' With four categories, each percentage is weighted by its own headcount. If counts
 			' were given as a single category, indexes 1 to 3 are still 0, so the result equals
 			' category 1's percentage.
-			sngPercentBenefitsOverall = (CSng(GetNumbers1(nPercentBenefitsPick, "InBenefitsPercents", "None", False)) * lCountObX(0) + CSng(GetNumbers2(nPercentBenefitsPick, "InBenefitsPercents", "None", 0)) * lCountObX(1) + CSng(GetNumbers3(nPercentBenefitsPick, "InBenefitsPercents", "None", 0)) * lCountObX(2) + CSng(GetNumbers4(nPercentBenefitsPick, "InBenefitsPercents", "None", 0)) * lCountObX(3)) / (lCountObX(0) + lCountObX(1) + lCountObX(2) + lCountObX(3))
+			sngPercentBenefitsOverall = (CSng(GetNumbers1(nPercentBenefitsPick, "InBenefitsPercents", "None", False)) * lHighBMICountByCat(0) + CSng(GetNumbers2(nPercentBenefitsPick, "InBenefitsPercents", "None", 0)) * lHighBMICountByCat(1) + CSng(GetNumbers3(nPercentBenefitsPick, "InBenefitsPercents", "None", 0)) * lHighBMICountByCat(2) + CSng(GetNumbers4(nPercentBenefitsPick, "InBenefitsPercents", "None", 0)) * lHighBMICountByCat(3)) / (lHighBMICountByCat(0) + lHighBMICountByCat(1) + lHighBMICountByCat(2) + lHighBMICountByCat(3))
 			
 		End If
 		
@@ -411,57 +400,53 @@ Partial Friend Class frmOutput
 		'load OUTPUTS
 		lvwCosts.BeginUpdate()
 		
-		' Columns run OW, Ob1, Ob2, Ob3, then total. L02b holds Ob2 even though L03 follows it in
-		' the numbering.
-		L01 = MedCost(dsObesity.Tables("TableMedCosts_OW"), "OW")
-		L02 = MedCost(dsObesity.Tables("TableMedCosts_Ob1"), "Ob1")
-		L02b = MedCost(dsObesity.Tables("TableMedCosts_Ob2"), "Ob2")
-		L03 = MedCost(dsObesity.Tables("TableMedCosts_Ob3"), "Ob3")
+		' Columns run OW, Ob1, Ob2, Ob3, then total.
+		lMedCost_OW = MedCost(dsObesity.Tables("TableMedCosts_OW"), "OW")
+		lMedCost_Ob1 = MedCost(dsObesity.Tables("TableMedCosts_Ob1"), "Ob1")
+		lMedCost_Ob2 = MedCost(dsObesity.Tables("TableMedCosts_Ob2"), "Ob2")
+		lMedCost_Ob3 = MedCost(dsObesity.Tables("TableMedCosts_Ob3"), "Ob3")
 		' Dollar amounts are rounded to the nearest 100 with CLng, which rounds halves to even:
 		' 12,350 shows as $12,400 but 12,250 as $12,200. The total is rounded after summing, so it
 		' can differ from the sum of the rounded group figures.
-		AddCostItem("Total annual medical costs attributable to high BMI*", "$" & FormatNumber(CLng(L01 / 100) * 100, 0), "$" & FormatNumber(CLng(L02 / 100) * 100, 0), "$" & FormatNumber(CLng(L02b / 100) * 100, 0), "$" & FormatNumber(CLng(L03 / 100) * 100, 0), "$" & FormatNumber(CLng((L02 + L02b + L03 + L01) / 100) * 100, 0), True)
+		AddCostItem("Total annual medical costs attributable to high BMI*", "$" & FormatNumber(CLng(lMedCost_OW / 100) * 100, 0), "$" & FormatNumber(CLng(lMedCost_Ob1 / 100) * 100, 0), "$" & FormatNumber(CLng(lMedCost_Ob2 / 100) * 100, 0), "$" & FormatNumber(CLng(lMedCost_Ob3 / 100) * 100, 0), "$" & FormatNumber(CLng((lMedCost_Ob1 + lMedCost_Ob2 + lMedCost_Ob3 + lMedCost_OW) / 100) * 100, 0), True)
 		' Shares are computed only when the total is positive, so the division never runs on zero.
 		' Otherwise every share shows 0%.
-		If L02 + L02b + L03 + L01 > 0 Then
-			AddCostItem("  [% of total costs across BMI groups]", "[" & FormatNumber((L01 / (L02 + L02b + L03 + L01)) * 100, 0) & "%]", "[" & FormatNumber((L02 / (L02 + L02b + L03 + L01)) * 100, 0) & "%]", "[" & FormatNumber((L02b / (L02 + L02b + L03 + L01)) * 100, 0) & "%]", "[" & FormatNumber((L03 / (L02 + L02b + L03 + L01)) * 100, 0) & "%]", "[100%]", False)
+		If lMedCost_Ob1 + lMedCost_Ob2 + lMedCost_Ob3 + lMedCost_OW > 0 Then
+			AddCostItem("  [% of total costs across BMI groups]", "[" & FormatNumber((lMedCost_OW / (lMedCost_Ob1 + lMedCost_Ob2 + lMedCost_Ob3 + lMedCost_OW)) * 100, 0) & "%]", "[" & FormatNumber((lMedCost_Ob1 / (lMedCost_Ob1 + lMedCost_Ob2 + lMedCost_Ob3 + lMedCost_OW)) * 100, 0) & "%]", "[" & FormatNumber((lMedCost_Ob2 / (lMedCost_Ob1 + lMedCost_Ob2 + lMedCost_Ob3 + lMedCost_OW)) * 100, 0) & "%]", "[" & FormatNumber((lMedCost_Ob3 / (lMedCost_Ob1 + lMedCost_Ob2 + lMedCost_Ob3 + lMedCost_OW)) * 100, 0) & "%]", "[100%]", False)
 		Else
 			AddCostItem("  [% of total costs across BMI groups]", "[0%]", "[0%]", "[0%]", "[0%]", "[100%]", False)
 		End If
 		
 		AddBlankCostRow()
 		
-		' Each group's days and costs come from the same pair of count and work-loss tables. L08
-		' to L11 are days and L04 to L07 are dollars.
-		L08 = WorkLossDays(dsObesity.Tables("InCounts_OW"), dsObesity.Tables("TableWorkLoss_OW"))
-		L04 = WorkLossCost(dsObesity.Tables("InCounts_OW"), dsObesity.Tables("TableWorkLoss_OW"))
-		L09 = WorkLossDays(dsObesity.Tables("InCounts_Ob1"), dsObesity.Tables("TableWorkLoss_Ob1"))
-		L05 = WorkLossCost(dsObesity.Tables("InCounts_Ob1"), dsObesity.Tables("TableWorkLoss_Ob1"))
-		L10 = WorkLossDays(dsObesity.Tables("InCounts_Ob2"), dsObesity.Tables("TableWorkLoss_Ob2"))
-		L06 = WorkLossCost(dsObesity.Tables("InCounts_Ob2"), dsObesity.Tables("TableWorkLoss_Ob2"))
-		L11 = WorkLossDays(dsObesity.Tables("InCounts_Ob3"), dsObesity.Tables("TableWorkLoss_Ob3"))
-		L07 = WorkLossCost(dsObesity.Tables("InCounts_Ob3"), dsObesity.Tables("TableWorkLoss_Ob3"))
-		AddCostItem("Total annual work loss costs attributable to high BMI*", "$" & FormatNumber(CLng(L04 / 100) * 100, 0), "$" & FormatNumber(CLng(L05 / 100) * 100, 0), "$" & FormatNumber(CLng(L06 / 100) * 100, 0), "$" & FormatNumber(CLng(L07 / 100) * 100, 0), "$" & FormatNumber(CLng((L05 + L06 + L07 + L04) / 100) * 100, 0), True)
+		' Each group's days and costs come from the same pair of count and work-loss tables.
+		lWorkLossDays_OW = WorkLossDays(dsObesity.Tables("InCounts_OW"), dsObesity.Tables("TableWorkLoss_OW"))
+		lWorkLossCost_OW = WorkLossCost(dsObesity.Tables("InCounts_OW"), dsObesity.Tables("TableWorkLoss_OW"))
+		lWorkLossDays_Ob1 = WorkLossDays(dsObesity.Tables("InCounts_Ob1"), dsObesity.Tables("TableWorkLoss_Ob1"))
+		lWorkLossCost_Ob1 = WorkLossCost(dsObesity.Tables("InCounts_Ob1"), dsObesity.Tables("TableWorkLoss_Ob1"))
+		lWorkLossDays_Ob2 = WorkLossDays(dsObesity.Tables("InCounts_Ob2"), dsObesity.Tables("TableWorkLoss_Ob2"))
+		lWorkLossCost_Ob2 = WorkLossCost(dsObesity.Tables("InCounts_Ob2"), dsObesity.Tables("TableWorkLoss_Ob2"))
+		lWorkLossDays_Ob3 = WorkLossDays(dsObesity.Tables("InCounts_Ob3"), dsObesity.Tables("TableWorkLoss_Ob3"))
+		lWorkLossCost_Ob3 = WorkLossCost(dsObesity.Tables("InCounts_Ob3"), dsObesity.Tables("TableWorkLoss_Ob3"))
+		AddCostItem("Total annual work loss costs attributable to high BMI*", "$" & FormatNumber(CLng(lWorkLossCost_OW / 100) * 100, 0), "$" & FormatNumber(CLng(lWorkLossCost_Ob1 / 100) * 100, 0), "$" & FormatNumber(CLng(lWorkLossCost_Ob2 / 100) * 100, 0), "$" & FormatNumber(CLng(lWorkLossCost_Ob3 / 100) * 100, 0), "$" & FormatNumber(CLng((lWorkLossCost_Ob1 + lWorkLossCost_Ob2 + lWorkLossCost_Ob3 + lWorkLossCost_OW) / 100) * 100, 0), True)
 		' The same zero guard as for medical costs applies here.
-		If L05 + L06 + L07 + L04 > 0 Then
-			AddCostItem("  [% of total costs across BMI groups]", "[" & FormatNumber((L04 / (L05 + L06 + L07 + L04)) * 100, 0) & "%]", "[" & FormatNumber((L05 / (L05 + L06 + L07 + L04)) * 100, 0) & "%]", "[" & FormatNumber((L06 / (L05 + L06 + L07 + L04)) * 100, 0) & "%]", "[" & FormatNumber((L07 / (L05 + L06 + L07 + L04)) * 100, 0) & "%]", "[100%]", False)
+		If lWorkLossCost_Ob1 + lWorkLossCost_Ob2 + lWorkLossCost_Ob3 + lWorkLossCost_OW > 0 Then
+			AddCostItem("  [% of total costs across BMI groups]", "[" & FormatNumber((lWorkLossCost_OW / (lWorkLossCost_Ob1 + lWorkLossCost_Ob2 + lWorkLossCost_Ob3 + lWorkLossCost_OW)) * 100, 0) & "%]", "[" & FormatNumber((lWorkLossCost_Ob1 / (lWorkLossCost_Ob1 + lWorkLossCost_Ob2 + lWorkLossCost_Ob3 + lWorkLossCost_OW)) * 100, 0) & "%]", "[" & FormatNumber((lWorkLossCost_Ob2 / (lWorkLossCost_Ob1 + lWorkLossCost_Ob2 + lWorkLossCost_Ob3 + lWorkLossCost_OW)) * 100, 0) & "%]", "[" & FormatNumber((lWorkLossCost_Ob3 / (lWorkLossCost_Ob1 + lWorkLossCost_Ob2 + lWorkLossCost_Ob3 + lWorkLossCost_OW)) * 100, 0) & "%]", "[100%]", False)
 		Else
 			AddCostItem("  [% of total costs across BMI groups]", "[0%]", "[0%]", "[0%]", "[0%]", "[100%]", False)
 		End If
 		
-		AddCostItem("  Annual work days lost", "  " & FormatNumber(L08, 0) & " days", "  " & FormatNumber(L09, 0) & " days", "  " & FormatNumber(L10, 0) & " days", "  " & FormatNumber(L11, 0) & " days", "  " & FormatNumber(L09 + L10 + L11 + L08, 0) & " days", False)
+		AddCostItem("  Annual work days lost", "  " & FormatNumber(lWorkLossDays_OW, 0) & " days", "  " & FormatNumber(lWorkLossDays_Ob1, 0) & " days", "  " & FormatNumber(lWorkLossDays_Ob2, 0) & " days", "  " & FormatNumber(lWorkLossDays_Ob3, 0) & " days", "  " & FormatNumber(lWorkLossDays_Ob1 + lWorkLossDays_Ob2 + lWorkLossDays_Ob3 + lWorkLossDays_OW, 0) & " days", False)
 		
 		AddBlankCostRow()
 		
-		' L13 belongs to OW, L12 to Ob1, L14 to Ob2 and L15 to Ob3. The numbering does not follow
-		' column order.
-		L13 = L01 + L04
-		L12 = L02 + L05
-		L14 = L02b + L06
-		L15 = L03 + L07
-		AddCostItem("Total costs attributable to high BMI", "$" & FormatNumber(CLng(L13 / 100) * 100, 0), "$" & FormatNumber(CLng(L12 / 100) * 100, 0), "$" & FormatNumber(CLng((L14) / 100) * 100, 0), "$" & FormatNumber(CLng((L15) / 100) * 100, 0), "$" & FormatNumber(CLng((L12 + L14 + L15 + L13) / 100) * 100, 0), True)
-		If L12 + L14 + L15 + L13 > 0 Then
-			AddCostItem("  [% of total costs across BMI groups]", "[" & FormatNumber((L13 / (L12 + L14 + L15 + L13)) * 100, 0) & "%]", "[" & FormatNumber((L12 / (L12 + L14 + L15 + L13)) * 100, 0) & "%]", "[" & FormatNumber((L14 / (L12 + L14 + L15 + L13)) * 100, 0) & "%]", "[" & FormatNumber((L15 / (L12 + L14 + L15 + L13)) * 100, 0) & "%]", "[100%]", False)
+		lTotalCost_OW = lMedCost_OW + lWorkLossCost_OW
+		lTotalCost_Ob1 = lMedCost_Ob1 + lWorkLossCost_Ob1
+		lTotalCost_Ob2 = lMedCost_Ob2 + lWorkLossCost_Ob2
+		lTotalCost_Ob3 = lMedCost_Ob3 + lWorkLossCost_Ob3
+		AddCostItem("Total costs attributable to high BMI", "$" & FormatNumber(CLng(lTotalCost_OW / 100) * 100, 0), "$" & FormatNumber(CLng(lTotalCost_Ob1 / 100) * 100, 0), "$" & FormatNumber(CLng((lTotalCost_Ob2) / 100) * 100, 0), "$" & FormatNumber(CLng((lTotalCost_Ob3) / 100) * 100, 0), "$" & FormatNumber(CLng((lTotalCost_Ob1 + lTotalCost_Ob2 + lTotalCost_Ob3 + lTotalCost_OW) / 100) * 100, 0), True)
+		If lTotalCost_Ob1 + lTotalCost_Ob2 + lTotalCost_Ob3 + lTotalCost_OW > 0 Then
+			AddCostItem("  [% of total costs across BMI groups]", "[" & FormatNumber((lTotalCost_OW / (lTotalCost_Ob1 + lTotalCost_Ob2 + lTotalCost_Ob3 + lTotalCost_OW)) * 100, 0) & "%]", "[" & FormatNumber((lTotalCost_Ob1 / (lTotalCost_Ob1 + lTotalCost_Ob2 + lTotalCost_Ob3 + lTotalCost_OW)) * 100, 0) & "%]", "[" & FormatNumber((lTotalCost_Ob2 / (lTotalCost_Ob1 + lTotalCost_Ob2 + lTotalCost_Ob3 + lTotalCost_OW)) * 100, 0) & "%]", "[" & FormatNumber((lTotalCost_Ob3 / (lTotalCost_Ob1 + lTotalCost_Ob2 + lTotalCost_Ob3 + lTotalCost_OW)) * 100, 0) & "%]", "[100%]", False)
 		Else
 			AddCostItem("  [% of total costs across BMI groups]", "[0%]", "[0%]", "[0%]", "[0%]", "[100%]", False)
 		End If
@@ -479,13 +464,13 @@ Partial Friend Class frmOutput
 		
 		AddBlankCostRow()
 		
-		AddCostItem("Average attributable cost per high-BMI employee", RoundToString("$", 10, L13, lObeseCountTotal_OW), RoundToString("$", 10, L12, lObeseCountTotal_Ob1), RoundToString("$", 10, L14, lObeseCountTotal_Ob2), RoundToString("$", 10, L15, lObeseCountTotal_Ob3), RoundToString("$", 10, L12 + L14 + L15 + L13, lObeseCountTotal_Ob1 + lObeseCountTotal_Ob2 + lObeseCountTotal_Ob3 + lObeseCountTotal_OW), True)
+		AddCostItem("Average attributable cost per high-BMI employee", RoundToString("$", 10, lTotalCost_OW, lObeseCountTotal_OW), RoundToString("$", 10, lTotalCost_Ob1, lObeseCountTotal_Ob1), RoundToString("$", 10, lTotalCost_Ob2, lObeseCountTotal_Ob2), RoundToString("$", 10, lTotalCost_Ob3, lObeseCountTotal_Ob3), RoundToString("$", 10, lTotalCost_Ob1 + lTotalCost_Ob2 + lTotalCost_Ob3 + lTotalCost_OW, lObeseCountTotal_Ob1 + lObeseCountTotal_Ob2 + lObeseCountTotal_Ob3 + lObeseCountTotal_OW), True)
 		
 		AddBlankCostRow()
 		
-		AddCostItem("  Medical costs", RoundToString("$", 10, L01, lObeseCountTotal_OW), RoundToString("$", 10, L02, lObeseCountTotal_Ob1), RoundToString("$", 10, L02b, lObeseCountTotal_Ob2), RoundToString("$", 10, L03, lObeseCountTotal_Ob3), RoundToString("$", 10, L02 + L02b + L03 + L01, lObeseCountTotal_Ob1 + lObeseCountTotal_Ob2 + lObeseCountTotal_Ob3 + lObeseCountTotal_OW), False)
+		AddCostItem("  Medical costs", RoundToString("$", 10, lMedCost_OW, lObeseCountTotal_OW), RoundToString("$", 10, lMedCost_Ob1, lObeseCountTotal_Ob1), RoundToString("$", 10, lMedCost_Ob2, lObeseCountTotal_Ob2), RoundToString("$", 10, lMedCost_Ob3, lObeseCountTotal_Ob3), RoundToString("$", 10, lMedCost_Ob1 + lMedCost_Ob2 + lMedCost_Ob3 + lMedCost_OW, lObeseCountTotal_Ob1 + lObeseCountTotal_Ob2 + lObeseCountTotal_Ob3 + lObeseCountTotal_OW), False)
 		
-		AddCostItem("  Work loss costs", RoundToString("$", 10, L04, lObeseCountTotal_OW), RoundToString("$", 10, L05, lObeseCountTotal_Ob1), RoundToString("$", 10, L06, lObeseCountTotal_Ob2), RoundToString("$", 10, L07, lObeseCountTotal_Ob3), RoundToString("$", 10, L05 + L06 + L07 + L04, lObeseCountTotal_Ob1 + lObeseCountTotal_Ob2 + lObeseCountTotal_Ob3 + lObeseCountTotal_OW), False)
+		AddCostItem("  Work loss costs", RoundToString("$", 10, lWorkLossCost_OW, lObeseCountTotal_OW), RoundToString("$", 10, lWorkLossCost_Ob1, lObeseCountTotal_Ob1), RoundToString("$", 10, lWorkLossCost_Ob2, lObeseCountTotal_Ob2), RoundToString("$", 10, lWorkLossCost_Ob3, lObeseCountTotal_Ob3), RoundToString("$", 10, lWorkLossCost_Ob1 + lWorkLossCost_Ob2 + lWorkLossCost_Ob3 + lWorkLossCost_OW, lObeseCountTotal_Ob1 + lObeseCountTotal_Ob2 + lObeseCountTotal_Ob3 + lObeseCountTotal_OW), False)
 		
 		' The column width is set before EndUpdate, so the list is drawn once at its final width.
 		lvwCosts.Columns(0).Width = 300
