@@ -4,10 +4,9 @@ Partial Friend Class frmOutput
 
     Private Function CalcROIMed(ByVal nIntnCopayDollars As Integer, ByVal nIntnCopay As Integer, ByVal nTargetPop As Integer, ByVal nIntnCost_1 As Integer, ByVal nIntnCost_2 As Integer, ByVal strWtLossForm As String, ByVal sngWtLoss1 As Single, ByVal sngWtLoss2 As Single, ByVal sngEnteredPartRate As Single, ByVal rngTargetPopCosts As Object, ByVal nYrsCost As Integer, ByVal nYrsEffect As Integer, ByVal nCBAUnit As Integer, ByVal nCostUnit As Integer, ByVal nScenario As Integer) As String
 
-        Dim rng1d As DataTable
-        Dim lPrevSum13 As Long
-        Dim lSum13 As Long
-        Dim nYr13 As Integer
+        Dim lPrevSum As Long
+        Dim lSum As Long
+        Dim nYr As Integer
         Dim ROIMed As Boolean
         Dim nIntnCost1 As Integer
         Dim sngWtLoss As Single
@@ -15,15 +14,12 @@ Partial Friend Class frmOutput
 
         On Error GoTo ErrorHandler
 
-        rng1d = CType(rngTargetPopCosts, DataTable)
-
-        nYr13 = 0
+        nYr = 0
         ' The rate is read as a whole percent: CInt rounds the text, so 5 gives 0.05. Non-numeric
         ' text jumps to the error handler.
         sngDR = CInt(txtDiscountRate.Text) / 100
-        lSum13 = 0
-        lPrevSum13 = 0
-        lSum13 = 0
+        lSum = 0
+        lPrevSum = 0
         ' With no programme cost the savings are never computed and the result is positive for all
         ' years.
         If (nIntnCost_1 + nIntnCost_2) = 0 Then
@@ -34,18 +30,18 @@ Partial Friend Class frmOutput
 
         ' The loop stops in one of three ways. The sum turns non-negative after a negative first
         ' year (break-even). The sum falls to zero or below after a non-negative first year
-        ' (savings run out). Or year 21 is reached. The nYr13 > 1 test keeps the starting zero sum
+        ' (savings run out). Or year 21 is reached. The nYr > 1 test keeps the starting zero sum
         ' from ending the loop before year 1 is counted.
-        Do While Not (((lSum13 >= 0) And (ROIMed = False) And (nYr13 > 1)) Or ((lSum13 <= 0) And (ROIMed = True)) Or (nYr13 = 21))
-            nYr13 = nYr13 + 1
+        Do While Not (((lSum >= 0) And (ROIMed = False) And (nYr > 1)) Or ((lSum <= 0) And (ROIMed = True)) Or (nYr = 21))
+            nYr = nYr + 1
 
-            lPrevSum13 = lSum13
+            lPrevSum = lSum
 
             ' Year 1 uses the first-year cost, years 2 to nYrsCost the later-year cost, and later
             ' years none. If nYrsCost is 1 or less, only year 1 carries a cost.
-            If nYr13 = 1 Then
+            If nYr = 1 Then
                 nIntnCost1 = nIntnCost_1
-            ElseIf nYr13 <= nYrsCost Then
+            ElseIf nYr <= nYrsCost Then
                 nIntnCost1 = nIntnCost_2
             Else
                 nIntnCost1 = 0
@@ -53,9 +49,9 @@ Partial Friend Class frmOutput
 
             ' Weight loss follows the same pattern with nYrsEffect, so savings may stop before or
             ' after costs do.
-            If nYr13 = 1 Then
+            If nYr = 1 Then
                 sngWtLoss = sngWtLoss1
-            ElseIf nYr13 <= nYrsEffect Then
+            ElseIf nYr <= nYrsEffect Then
                 sngWtLoss = sngWtLoss2
             Else
                 sngWtLoss = 0
@@ -64,15 +60,15 @@ Partial Friend Class frmOutput
             ' Each year's net (savings minus costs) is discounted by (1 + rate)^(year - 1), so
             ' year 1 is undiscounted. Example: a net 1,000 in year 3 at 5% adds 1000 / 1.1025,
             ' about 907. CLng rounds the running sum every year.
-            lSum13 = CLng(lSum13 + ((CalcIntnSaveMed(nTargetPop, sngEnteredPartRate, nIntnCopayDollars, rng1d, nCBAUnit, strWtLossForm, sngWtLoss, "Number") - CalcIntnImplCosts(nTargetPop, sngEnteredPartRate, nIntnCost1, nIntnCopay, nCBAUnit, nCostUnit)) / (1 + sngDR) ^ (nYr13 - 1)))
+            lSum = CLng(lSum + ((CalcIntnSaveMed(nTargetPop, sngEnteredPartRate, nIntnCopayDollars, rngTargetPopCosts, nCBAUnit, strWtLossForm, sngWtLoss, "Number") - CalcIntnImplCosts(nTargetPop, sngEnteredPartRate, nIntnCost1, nIntnCopay, nCBAUnit, nCostUnit)) / (1 + sngDR) ^ (nYr - 1)))
             ' ROIMed can only become True in year 1. It decides whether the loop looks for savings
             ' running out or for break-even.
-            If (nYr13 = 1) And (lSum13 >= 0) Then ROIMed = True
+            If (nYr = 1) And (lSum >= 0) Then ROIMed = True
         Loop
 
         ' Year 21 takes this branch whatever its own sum is, so a crossing first seen in year 21
         ' reports "No" or "Yes (All years)".
-        If nYr13 = 21 Then
+        If nYr = 21 Then
             If ROIMed Then
                 CalcROIMed = "Yes (All years)"
             Else
@@ -80,21 +76,21 @@ Partial Friend Class frmOutput
             End If
         Else
             If ROIMed Then
-                If (lPrevSum13 - lSum13) <> 0 Then
+                If (lPrevSum - lSum) <> 0 Then
                     ' Here the sum falls from positive to zero or below. Example: +200 after year
                     ' 4 and -200 after year 5 give 4 + 200/400 = 4.5 yrs.
-                    CalcROIMed = "Yes (until " & FormatNumber(nYr13 - 1 + lPrevSum13 / (lPrevSum13 - lSum13), 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
+                    CalcROIMed = "Yes (until " & FormatNumber(nYr - 1 + lPrevSum / (lPrevSum - lSum), 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
                 Else
-                    CalcROIMed = "Yes (until " & FormatNumber(nYr13 - 1, 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
+                    CalcROIMed = "Yes (until " & FormatNumber(nYr - 1, 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
                 End If
             Else
-                If (lPrevSum13 - lSum13) <> 0 Then
+                If (lPrevSum - lSum) <> 0 Then
                     ' Linear interpolation between the last two yearly sums gives a fractional
                     ' year. Example: -300 after year 3 and +100 after year 4 give 3 +
                     ' (-300)/(-400) = 3.75 yrs.
-                    CalcROIMed = "Yes (after " & FormatNumber(nYr13 - 1 + lPrevSum13 / (lPrevSum13 - lSum13), 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
+                    CalcROIMed = "Yes (after " & FormatNumber(nYr - 1 + lPrevSum / (lPrevSum - lSum), 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
                 Else
-                    CalcROIMed = "Yes (after " & FormatNumber(nYr13 - 1, 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
+                    CalcROIMed = "Yes (after " & FormatNumber(nYr - 1, 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
                 End If
             End If
         End If
@@ -109,10 +105,9 @@ ErrorHandler:
     End Function
     Private Function CalcROIAll(ByVal nIntnCopayDollars As Integer, ByVal nIntnCopay As Integer, ByVal nTargetPop As Integer, ByVal nIntnCost_1 As Integer, ByVal nIntnCost_2 As Integer, ByVal sngWorkLoss_1 As Single, ByVal sngWorkLoss_2 As Single, ByVal strWtLossForm As String, ByVal sngWtLoss1 As Single, ByVal sngWtLoss2 As Single, ByVal sngEnteredPartRate As Single, ByVal rngTargetPopCosts As Object, ByVal nYrsCost As Integer, ByVal nYrsEffect As Integer, ByVal nCBAUnit As Integer, ByVal nCostUnit As Integer, ByVal nScenario As Integer) As String
 
-        Dim rng1d As DataTable
-        Dim lPrevSum12 As Long
-        Dim lSum12 As Long
-        Dim nYr12 As Integer
+        Dim lPrevSum As Long
+        Dim lSum As Long
+        Dim nYr As Integer
         Dim ROIAll As Boolean
         Dim nIntnCost1 As Integer
         Dim sngWorkLoss As Single
@@ -121,13 +116,10 @@ ErrorHandler:
 
         On Error GoTo ErrorHandler
 
-        rng1d = CType(rngTargetPopCosts, DataTable)
-
-        nYr12 = 0
+        nYr = 0
         sngDR = CInt(txtDiscountRate.Text) / 100
-        lSum12 = 0
-        lPrevSum12 = 0
-        lSum12 = 0
+        lSum = 0
+        lPrevSum = 0
         sngWtLoss = 0
         ' Lost work counts as a cost, so a programme with no fee but some lost work still goes
         ' through the yearly loop.
@@ -138,16 +130,16 @@ ErrorHandler:
 
         ' Same stopping rules and interpolation as CalcROIMed, with lost work included in the
         ' costs.
-        Do While Not (((lSum12 >= 0) And (ROIAll = False) And (nYr12 > 1)) Or ((lSum12 <= 0) And (ROIAll = True)) Or (nYr12 = 21))
-            nYr12 = nYr12 + 1
+        Do While Not (((lSum >= 0) And (ROIAll = False) And (nYr > 1)) Or ((lSum <= 0) And (ROIAll = True)) Or (nYr = 21))
+            nYr = nYr + 1
 
-            lPrevSum12 = lSum12
+            lPrevSum = lSum
 
             ' Lost work follows the cost years, not the effect years.
-            If nYr12 = 1 Then
+            If nYr = 1 Then
                 nIntnCost1 = nIntnCost_1
                 sngWorkLoss = sngWorkLoss_1
-            ElseIf nYr12 <= nYrsCost Then
+            ElseIf nYr <= nYrsCost Then
                 nIntnCost1 = nIntnCost_2
                 sngWorkLoss = sngWorkLoss_2
             Else
@@ -155,19 +147,19 @@ ErrorHandler:
                 sngWorkLoss = 0
             End If
 
-            If nYr12 = 1 Then
+            If nYr = 1 Then
                 sngWtLoss = sngWtLoss1
-            ElseIf nYr12 <= nYrsEffect Then
+            ElseIf nYr <= nYrsEffect Then
                 sngWtLoss = sngWtLoss2
             Else
                 sngWtLoss = 0
             End If
 
-            lSum12 = CLng(lSum12 + (CalcIntnSaveAll(nTargetPop, sngEnteredPartRate, nIntnCopayDollars, rng1d, nCBAUnit, strWtLossForm, sngWtLoss, "Number") - CalcIntnAllCosts(nTargetPop, sngEnteredPartRate, nIntnCost1, nIntnCopay, sngWorkLoss, nCBAUnit, nCostUnit)) / (1 + sngDR) ^ (nYr12 - 1))
-            If (nYr12 = 1) And (lSum12 >= 0) Then ROIAll = True
+            lSum = CLng(lSum + (CalcIntnSaveAll(nTargetPop, sngEnteredPartRate, nIntnCopayDollars, rngTargetPopCosts, nCBAUnit, strWtLossForm, sngWtLoss, "Number") - CalcIntnAllCosts(nTargetPop, sngEnteredPartRate, nIntnCost1, nIntnCopay, sngWorkLoss, nCBAUnit, nCostUnit)) / (1 + sngDR) ^ (nYr - 1))
+            If (nYr = 1) And (lSum >= 0) Then ROIAll = True
         Loop
 
-        If nYr12 = 21 Then
+        If nYr = 21 Then
             If ROIAll Then
                 CalcROIAll = "Yes (All years)"
             Else
@@ -175,16 +167,16 @@ ErrorHandler:
             End If
         Else
             If ROIAll Then
-                If (lPrevSum12 - lSum12) <> 0 Then
-                    CalcROIAll = "Yes (until " & FormatNumber(nYr12 - 1 + lPrevSum12 / (lPrevSum12 - lSum12), 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
+                If (lPrevSum - lSum) <> 0 Then
+                    CalcROIAll = "Yes (until " & FormatNumber(nYr - 1 + lPrevSum / (lPrevSum - lSum), 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
                 Else
-                    CalcROIAll = "Yes (until " & FormatNumber(nYr12 - 1, 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
+                    CalcROIAll = "Yes (until " & FormatNumber(nYr - 1, 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
                 End If
             Else
-                If (lPrevSum12 - lSum12) <> 0 Then
-                    CalcROIAll = "Yes (after " & FormatNumber(nYr12 - 1 + lPrevSum12 / (lPrevSum12 - lSum12), 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
+                If (lPrevSum - lSum) <> 0 Then
+                    CalcROIAll = "Yes (after " & FormatNumber(nYr - 1 + lPrevSum / (lPrevSum - lSum), 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
                 Else
-                    CalcROIAll = "Yes (after " & FormatNumber(nYr12 - 1, 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
+                    CalcROIAll = "Yes (after " & FormatNumber(nYr - 1, 1, TriState.True, TriState.UseDefault, TriState.UseDefault) & " yrs)"
                 End If
             End If
         End If
@@ -203,15 +195,12 @@ ErrorHandler:
     Private Function CalcNumParticipants(ByVal nTargetPop As Integer, ByVal sngEnteredPartRate As Single, Optional ByVal nIntnCopay As Integer = 0) As Integer
 
         Dim lObeseTotal As Long
-        Dim rngIndivInputs As DataTable
         Dim nIndustry As Integer
         Dim sngParticipants As Single
 
         On Error GoTo ErrorHandler
 
         lObeseTotal = lObeseCountTotal_Ob1 + lObeseCountTotal_Ob2 + lObeseCountTotal_Ob3
-
-        rngIndivInputs = dsObesity.Tables("ListIntnTargetPops")
 
         nIndustry = CInt(dsObesity.Tables("InIndustry").Rows(1).Item(1) + 1)
 

@@ -11,15 +11,9 @@ Partial Friend Class frmOutput
     ''' </summary>
     Private Function UpdateIntnCalcs(ByVal nScenario As Integer) As Boolean
         On Error GoTo ErrHandler
-        Dim dtInCounts1 As DataTable, dtInCounts2 As DataTable
-        Dim dtInCounts3 As DataTable, dtInCountsOW As DataTable
-        Dim lVulnUnit As Long, nVulnUnitDaysLost As Integer
+        Dim lIntnCostAllYrs As Long, nIntnCopayDollars As Integer
         Dim strWtLossUnit As String, fWtLoss(1) As Single
 
-        dtInCounts1 = dsObesity.Tables("InCounts_Ob1")
-        dtInCounts2 = dsObesity.Tables("InCounts_Ob2")
-        dtInCounts3 = dsObesity.Tables("InCounts_Ob3")
-        dtInCountsOW = dsObesity.Tables("InCounts_OW")
         ' True is the default result. It stands when bFullyLoaded is False, so nothing is computed
         ' and no message is shown while the form is still loading.
         UpdateIntnCalcs = True
@@ -47,10 +41,10 @@ Partial Friend Class frmOutput
                     ' For example, 200 + 150 * (3 - 1) = 500. Assigning the Double to a Long
                     ' rounds to the nearest whole number, with halves going to the even number, so
                     ' 500.5 becomes 500.
-                    lVulnUnit = (CDbl(txtIntnCost1_1.Text) + CDbl(txtIntnCost1_2.Text) * (CDbl(txtYrsCost1.Text) - 1))
+                    lIntnCostAllYrs = (CDbl(txtIntnCost1_1.Text) + CDbl(txtIntnCost1_2.Text) * (CDbl(txtYrsCost1.Text) - 1))
                     ' The copay percentage of that total, rounded by CInt. For example, 20% of 500
                     ' gives 100.
-                    nVulnUnitDaysLost = CInt((CDbl(txtIntnCopay1.Text) / 100) * lVulnUnit)
+                    nIntnCopayDollars = CInt((CDbl(txtIntnCopay1.Text) / 100) * lIntnCostAllYrs)
                     ' When checked, absolute weight loss is used in the unit chosen in
                     ' cboWtLossUnit. Otherwise the percentage boxes are used and the unit is
                     ' "pct".
@@ -77,8 +71,8 @@ Partial Friend Class frmOutput
                     End If
 
                     ' Same derivation as scenario 1, using the scenario 2 boxes.
-                    lVulnUnit = (CDbl(txtIntnCost2_1.Text) + CDbl(txtIntnCost2_2.Text) * (CDbl(txtYrsCost2.Text) - 1))
-                    nVulnUnitDaysLost = CInt((CDbl(txtIntnCopay2.Text) / 100) * lVulnUnit)
+                    lIntnCostAllYrs = (CDbl(txtIntnCost2_1.Text) + CDbl(txtIntnCost2_2.Text) * (CDbl(txtYrsCost2.Text) - 1))
+                    nIntnCopayDollars = CInt((CDbl(txtIntnCopay2.Text) / 100) * lIntnCostAllYrs)
                     ' Same choice between absolute and percentage weight loss as scenario 1.
                     If chkWtLoss2.CheckState = System.Windows.Forms.CheckState.Checked Then
                         strWtLossUnit = cboWtLossUnit.Text
@@ -96,10 +90,10 @@ Partial Friend Class frmOutput
                 Case 1:
                     ' The displayed count is rounded to whole people. The test below calls
                     ' CalcNumParticipants again rather than reading this text.
-                    txtNumParts1.Text = FormatNumber(CalcNumParticipants(cboTargetPop1.SelectedIndex, CSng(txtPartRate1.Text), nVulnUnitDaysLost), 0, TriState.True)
+                    txtNumParts1.Text = FormatNumber(CalcNumParticipants(cboTargetPop1.SelectedIndex, CSng(txtPartRate1.Text), nIntnCopayDollars), 0, TriState.True)
 
                     ' A zero count skips every calculation and falls through to the n/a branch.
-                    If CalcNumParticipants(cboTargetPop1.SelectedIndex, CSng(txtPartRate1.Text), nVulnUnitDaysLost) <> 0 Then
+                    If CalcNumParticipants(cboTargetPop1.SelectedIndex, CSng(txtPartRate1.Text), nIntnCopayDollars) <> 0 Then
                         'intervention costs in INTN COST TAB
                         txtIntnCostIntnOnly1_1.Text = FormatCurrency(AutoRnd(CalcIntnImplCosts(cboTargetPop1.SelectedIndex, _
                                 CSng(txtPartRate1.Text), CInt(txtIntnCost1_1.Text), CInt(txtIntnCopay1.Text), _
@@ -128,38 +122,38 @@ Partial Friend Class frmOutput
 
                         'medical savings in INTERVENTION OUTCOMES TAB
                         txtIntnSaveMed1_1.Text = FormatCurrency(AutoRnd(CalcIntnSaveMed(cboTargetPop1.SelectedIndex, _
-                                 CSng(txtPartRate1.Text), nVulnUnitDaysLost, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(0), "Number")), 0, TriState.True, TriState.True) & _
+                                 CSng(txtPartRate1.Text), nIntnCopayDollars, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(0), "Number")), 0, TriState.True, TriState.True) & _
                                  " (" & FormatNumber(CalcIntnSaveMed(cboTargetPop1.SelectedIndex, _
-                                 CSng(txtPartRate1.Text), nVulnUnitDaysLost, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(0), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
+                                 CSng(txtPartRate1.Text), nIntnCopayDollars, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(0), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
                         ' Second-period savings depend on the years of effect, not the years of
                         ' cost. So costs and savings can have different periods filled.
                         If CInt(txtYrsEffect1.Text) > 1 Then
                             txtIntnSaveMed1_2.Text = FormatCurrency(AutoRnd(CalcIntnSaveMed(cboTargetPop1.SelectedIndex, _
-                                     CSng(txtPartRate1.Text), nVulnUnitDaysLost, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(1), "Number")), 0, TriState.True, TriState.True) & _
+                                     CSng(txtPartRate1.Text), nIntnCopayDollars, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(1), "Number")), 0, TriState.True, TriState.True) & _
                                      " (" & FormatNumber(CalcIntnSaveMed(cboTargetPop1.SelectedIndex, _
-                                     CSng(txtPartRate1.Text), nVulnUnitDaysLost, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(1), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
+                                     CSng(txtPartRate1.Text), nIntnCopayDollars, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(1), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
                         Else
                             txtIntnSaveMed1_2.Text = FormatCurrency(0, 0, TriState.True, TriState.True)
                         End If
                         txtIntnSaveAll1_1.Text = FormatCurrency(AutoRnd(CalcIntnSaveAll(cboTargetPop1.SelectedIndex, _
-                             CSng(txtPartRate1.Text), nVulnUnitDaysLost, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(0), "Number")), 0, TriState.True, TriState.True) & _
+                             CSng(txtPartRate1.Text), nIntnCopayDollars, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(0), "Number")), 0, TriState.True, TriState.True) & _
                              " (" & FormatNumber(CalcIntnSaveAll(cboTargetPop1.SelectedIndex, _
-                             CSng(txtPartRate1.Text), nVulnUnitDaysLost, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(0), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
+                             CSng(txtPartRate1.Text), nIntnCopayDollars, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(0), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
                         If CInt(txtYrsEffect1.Text) > 1 Then
                             txtIntnSaveAll1_2.Text = FormatCurrency(AutoRnd(CalcIntnSaveAll(cboTargetPop1.SelectedIndex, _
-                                 CSng(txtPartRate1.Text), nVulnUnitDaysLost, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(1), "Number")), 0, TriState.True, TriState.True) & _
+                                 CSng(txtPartRate1.Text), nIntnCopayDollars, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(1), "Number")), 0, TriState.True, TriState.True) & _
                                  " (" & FormatNumber(CalcIntnSaveAll(cboTargetPop1.SelectedIndex, _
-                                 CSng(txtPartRate1.Text), nVulnUnitDaysLost, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(1), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
+                                 CSng(txtPartRate1.Text), nIntnCopayDollars, dtIntnCosts1, cboCBAUnit1.SelectedIndex, strWtLossUnit, fWtLoss(1), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
                         Else
                             txtIntnSaveAll1_2.Text = FormatCurrency(0, 0, TriState.True, TriState.True)
                         End If
                         'ROI totals in INTERVENTION OUTCOMES TAB
-                        txtROIMed1.Text = CalcROIMed(nVulnUnitDaysLost, CInt(txtIntnCopay1.Text), _
+                        txtROIMed1.Text = CalcROIMed(nIntnCopayDollars, CInt(txtIntnCopay1.Text), _
                                 cboTargetPop1.SelectedIndex, CInt(txtIntnCost1_1.Text), CInt(txtIntnCost1_2.Text), _
                                 strWtLossUnit, fWtLoss(0), fWtLoss(1), CSng(txtPartRate1.Text), dtIntnCosts1, _
                                 CInt(txtYrsCost1.Text), CInt(txtYrsEffect1.Text), cboCBAUnit1.SelectedIndex, cboCostUnit1.SelectedIndex, nScenario)
                         ' Same as the medical ROI, plus the work days lost for both periods.
-                        txtROIAll1.Text = CalcROIAll(nVulnUnitDaysLost, CInt(txtIntnCopay1.Text), _
+                        txtROIAll1.Text = CalcROIAll(nIntnCopayDollars, CInt(txtIntnCopay1.Text), _
                                         cboTargetPop1.SelectedIndex, CInt(txtIntnCost1_1.Text), CInt(txtIntnCost1_2.Text), _
                                         CSng(txtWorkDaysLost1_1.Text), CSng(txtWorkDaysLost1_2.Text), strWtLossUnit, fWtLoss(0), fWtLoss(1), CSng(txtPartRate1.Text), dtIntnCosts1, _
                                         CInt(txtYrsCost1.Text), CInt(txtYrsEffect1.Text), cboCBAUnit1.SelectedIndex, cboCostUnit1.SelectedIndex, nScenario)
@@ -223,9 +217,9 @@ Partial Friend Class frmOutput
                     End If
                 Case 2
                     ' Same flow as scenario 1, using the scenario 2 boxes and dtIntnCosts2.
-                    txtNumParts2.Text = FormatNumber(CalcNumParticipants(cboTargetPop2.SelectedIndex, CSng(txtPartRate2.Text), nVulnUnitDaysLost), 0, TriState.True)
+                    txtNumParts2.Text = FormatNumber(CalcNumParticipants(cboTargetPop2.SelectedIndex, CSng(txtPartRate2.Text), nIntnCopayDollars), 0, TriState.True)
                     ' A zero count skips every calculation and falls through to the n/a branch.
-                    If CalcNumParticipants(cboTargetPop2.SelectedIndex, CSng(txtPartRate2.Text), nVulnUnitDaysLost) <> "0" Then
+                    If CalcNumParticipants(cboTargetPop2.SelectedIndex, CSng(txtPartRate2.Text), nIntnCopayDollars) <> "0" Then
                         'intervention costs in INTN COST TAB
                         txtIntnCostIntnOnly2_1.Text = FormatCurrency(AutoRnd(CalcIntnImplCosts(cboTargetPop2.SelectedIndex, _
                                 CSng(txtPartRate2.Text), CInt(txtIntnCost2_1.Text), CInt(txtIntnCopay2.Text), _
@@ -252,37 +246,37 @@ Partial Friend Class frmOutput
 
                         'medical savings in INTERVENTION OUTCOMES TAB
                         txtIntnSaveMed2_1.Text = FormatCurrency(AutoRnd(CalcIntnSaveMed(cboTargetPop2.SelectedIndex, _
-                                 CSng(txtPartRate2.Text), nVulnUnitDaysLost, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(0), "Number")), 0, TriState.True, TriState.True) & _
+                                 CSng(txtPartRate2.Text), nIntnCopayDollars, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(0), "Number")), 0, TriState.True, TriState.True) & _
                                  " (" & FormatNumber(CalcIntnSaveMed(cboTargetPop2.SelectedIndex, _
-                                 CSng(txtPartRate2.Text), nVulnUnitDaysLost, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(0), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
+                                 CSng(txtPartRate2.Text), nIntnCopayDollars, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(0), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
                         ' Second-period savings depend on the years of effect, as in scenario 1.
                         If CInt(txtYrsEffect2.Text) > 1 Then
                             txtIntnSaveMed2_2.Text = FormatCurrency(AutoRnd(CalcIntnSaveMed(cboTargetPop2.SelectedIndex, _
-                                     CSng(txtPartRate2.Text), nVulnUnitDaysLost, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(1), "Number")), 0, TriState.True, TriState.True) & _
+                                     CSng(txtPartRate2.Text), nIntnCopayDollars, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(1), "Number")), 0, TriState.True, TriState.True) & _
                                      " (" & FormatNumber(CalcIntnSaveMed(cboTargetPop2.SelectedIndex, _
-                                     CSng(txtPartRate2.Text), nVulnUnitDaysLost, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(1), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
+                                     CSng(txtPartRate2.Text), nIntnCopayDollars, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(1), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
                         Else
                             txtIntnSaveMed2_2.Text = FormatCurrency(0, 0, TriState.True, TriState.True)
                         End If
                         txtIntnSaveAll2_1.Text = FormatCurrency(AutoRnd(CalcIntnSaveAll(cboTargetPop2.SelectedIndex, _
-                             CSng(txtPartRate2.Text), nVulnUnitDaysLost, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(0), "Number")), 0, TriState.True, TriState.True) & _
+                             CSng(txtPartRate2.Text), nIntnCopayDollars, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(0), "Number")), 0, TriState.True, TriState.True) & _
                              " (" & FormatNumber(CalcIntnSaveAll(cboTargetPop2.SelectedIndex, _
-                             CSng(txtPartRate2.Text), nVulnUnitDaysLost, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(0), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
+                             CSng(txtPartRate2.Text), nIntnCopayDollars, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(0), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
                         If CInt(txtYrsEffect2.Text) > 1 Then
                             txtIntnSaveAll2_2.Text = FormatCurrency(AutoRnd(CalcIntnSaveAll(cboTargetPop2.SelectedIndex, _
-                                 CSng(txtPartRate2.Text), nVulnUnitDaysLost, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(1), "Number")), 0, TriState.True, TriState.True) & _
+                                 CSng(txtPartRate2.Text), nIntnCopayDollars, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(1), "Number")), 0, TriState.True, TriState.True) & _
                                  " (" & FormatNumber(CalcIntnSaveAll(cboTargetPop2.SelectedIndex, _
-                                 CSng(txtPartRate2.Text), nVulnUnitDaysLost, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(1), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
+                                 CSng(txtPartRate2.Text), nIntnCopayDollars, dtIntnCosts2, cboCBAUnit2.SelectedIndex, strWtLossUnit, fWtLoss(1), "Percent") / 100, -1, TriState.True, TriState.False) & "%)"
                         Else
                             txtIntnSaveAll2_2.Text = FormatCurrency(0, 0, TriState.True, TriState.True)
                         End If
 
                         'ROI totals in INTERVENTION OUTCOMES TAB
-                        txtROIMed2.Text = CalcROIMed(nVulnUnitDaysLost, CInt(txtIntnCopay2.Text), _
+                        txtROIMed2.Text = CalcROIMed(nIntnCopayDollars, CInt(txtIntnCopay2.Text), _
                                 cboTargetPop2.SelectedIndex, CInt(txtIntnCost2_1.Text), CInt(txtIntnCost2_2.Text), _
                                 strWtLossUnit, fWtLoss(0), fWtLoss(1), CSng(txtPartRate2.Text), dtIntnCosts2, _
                                 CInt(txtYrsCost2.Text), CInt(txtYrsEffect2.Text), cboCBAUnit2.SelectedIndex, cboCostUnit2.SelectedIndex, nScenario)
-                        txtROIAll2.Text = CalcROIAll(nVulnUnitDaysLost, CInt(txtIntnCopay2.Text), _
+                        txtROIAll2.Text = CalcROIAll(nIntnCopayDollars, CInt(txtIntnCopay2.Text), _
                                         cboTargetPop2.SelectedIndex, CInt(txtIntnCost2_1.Text), CInt(txtIntnCost2_2.Text), _
                                         CSng(txtWorkDaysLost2_1.Text), CSng(txtWorkDaysLost2_2.Text), strWtLossUnit, fWtLoss(0), fWtLoss(1), CSng(txtPartRate2.Text), dtIntnCosts2, _
                                         CInt(txtYrsCost2.Text), CInt(txtYrsEffect2.Text), cboCBAUnit2.SelectedIndex, cboCostUnit2.SelectedIndex, nScenario)
