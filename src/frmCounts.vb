@@ -51,12 +51,10 @@ Friend Class frmCounts
 
     'Code used to disable close button that is integral to the Form_Closing event
     Protected Overrides Sub WndProc(ByRef m As Message)
-        ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, sent by the title-bar close button, the
-        ' system menu and Alt+F4. Only those set the flag, so Me.Close() from the buttons still
-        ' closes the form.
-        If m.Msg = &H112 Then
-            Dim wparam As Integer = m.WParam.ToInt32
-            If wparam = &HF060 Then bCloseClicked = True
+        ' WM_SYSCOMMAND with SC_CLOSE is sent by the title-bar close button, the system menu and
+        ' Alt+F4. Only those set the flag, so Me.Close() from the buttons still closes the form.
+        If m.Msg = WM_SYSCOMMAND Then
+            If m.WParam.ToInt32 = SC_CLOSE Then bCloseClicked = True
         End If
 
         MyBase.WndProc(m)

@@ -19,9 +19,6 @@ Partial Friend Class frmOutput
 	End Property
 #End Region 
 	Protected Overloads Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-		Const WM_SYSCOMMAND As Integer = &H112
-		Const SC_CLOSE As Integer = &HF060
-
 		If m.Msg = WM_SYSCOMMAND Then
 			If m.WParam.ToInt32() = SC_CLOSE Then
 				bCloseClicked = True

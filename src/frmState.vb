@@ -58,8 +58,6 @@ Partial Friend Class frmState
     Private bCloseClicked As Boolean = False
     'cancels the form close event for version 2 robustness -- use of the X button to close the form
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        Const SC_CLOSE As Integer = &HF060
-        Const WM_SYSCOMMAND As Integer = &H112
         ' The X button, system menu Close and Alt+F4 arrive as this message, but Me.Close calls
         ' from the buttons do not, so only user closes get cancelled.
         If m.Msg = WM_SYSCOMMAND Then

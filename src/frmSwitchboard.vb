@@ -25,9 +25,9 @@ Partial Class frmSwitchboard
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' The flag is set before the base call so that the Closing handler, which runs during that
         ' call, can tell the title-bar close from a Me.Close() call.
-        If m.Msg = &H112 Then    ' WM_SYSCOMMAND
+        If m.Msg = WM_SYSCOMMAND Then
             ' Intercept System Command
-            If m.WParam.ToInt32 = &HF060 Then    ' SC_CLOSE 
+            If m.WParam.ToInt32 = SC_CLOSE Then
                 '-- Intercept System Close Command
                 bCloseClicked = True
             End If

@@ -93,10 +93,10 @@ Friend Class frmWageBen
 #End Region
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, raised by the title-bar close button or
-        ' Alt+F4. The flag lets Closing tell this apart from Me.Close().
-        If m.Msg = &H112 Then 'if close button is clicked
-            If m.WParam.ToInt32 = CType(&HF060, Int32) Then
+        ' WM_SYSCOMMAND with SC_CLOSE is raised by the title-bar close button or Alt+F4. The flag
+        ' lets Closing tell this apart from Me.Close().
+        If m.Msg = WM_SYSCOMMAND Then 'if close button is clicked
+            If m.WParam.ToInt32 = SC_CLOSE Then
                 bCloseClicked = True
             End If
         End If
