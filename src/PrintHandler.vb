@@ -169,7 +169,7 @@ Public Class PrintHandler
         Dim sFrmC As StringFormat = New StringFormat()
         Dim sFrmR As StringFormat = New StringFormat()
         Dim nTextY As Single = 0
-        Dim nTextH As Integer = 0
+        Dim nTextW As Integer = 0
         Dim fYOffset As Single = 0
         Dim columns As ArrayList
         Dim fntCell As Font
@@ -418,10 +418,9 @@ Public Class PrintHandler
         ' The page number sits two lines below the bottom margin, centred on the full page
         ' width.
         nTextY = e.MarginBounds.Top + e.MarginBounds.Height + fh + fh
-        ' This holds the measured width of the label, used to centre it.
-        nTextH = CType(gr.MeasureString("Page " & nCurrPage.ToString, fntPrintFont).Width, Integer)
+        nTextW = CType(gr.MeasureString("Page " & nCurrPage.ToString, fntPrintFont).Width, Integer)
         gr.DrawString("Page " & nCurrPage.ToString, fntPrintFont, Brushes.Black, _
-         CType((e.PageBounds.Width - nTextH) / 2, Integer), nTextY)
+         CType((e.PageBounds.Width - nTextW) / 2, Integer), nTextY)
         sFrmL.Dispose()
         sFrmC.Dispose()
         sFrmR.Dispose()

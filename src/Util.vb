@@ -94,8 +94,8 @@ Module Util
     ''' </summary>
     Public Function FindControl(ByVal Container As Control, _
       ByVal sControlName As String) As Control
-        'x - The control to look into to
-        'x - The name of the control to look for
+        'Container - The control to look into
+        'sControlName - The name of the control to look for
 
         'a Control object to store the found control
         Dim ctrlLoop As Control

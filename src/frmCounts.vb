@@ -817,11 +817,11 @@ ErrHandler:
         ' Load sets Checked on one button, which raises this event before the form is ready.
         If bLoading Then Exit Sub
 
-        Dim ChkBox As RadioButton = sender
+        Dim optbtn As RadioButton = sender
 
         ' A switch raises CheckedChanged on both buttons, one of them unchecking; acting only on
         ' the checked one recomputes once.
-        If ChkBox.Checked Then
+        If optbtn.Checked Then
             Call OCUpdateReportCounts()
         End If
         Exit Sub
@@ -1044,7 +1044,6 @@ ErrHandler:
             Exit Sub       'Allow number to be entered
         End If
 
-        Dim tb As TextBox = sender
         Dim KeyAscii As Integer = Asc(e.KeyChar)
 
         ' Enter moves to the next control, which also raises Leave and stores the value.

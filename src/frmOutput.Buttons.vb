@@ -55,7 +55,7 @@ Partial Friend Class frmOutput
 	''' Each help button opens a new non-modal help window on its input or result.
 	''' </summary>
 	Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpIBDiscRate.Click, btnHelpIBNumParts.Click, btnHelpIBPartRate.Click, btnHelpIBROI.Click, btnHelpIBScenName.Click, btnHelpIBTargetPop.Click, btnHelpIBWtLoss.Click, btnHelpIBYrsCost.Click, btnHelpInputSummary.Click
-		Dim apuhelp As New frmHelp
+		Dim frmHelpWindow As New frmHelp
 		Dim sTopic As String, sText As String
 
 		Select Case CType(sender, Control).Name
@@ -88,10 +88,10 @@ Partial Friend Class frmOutput
 				sText = "The inputs entered for your company.  Unless otherwise specified, italicized inputs have been estimated by the calculator using industry-specific averages (or state averages where marked).  Prevalence estimates are based on data from NHIS, BRFSS and NHANES; compensation estimates on CPS and NHIS."
 		End Select
 
-		apuhelp.Show()
-		apuhelp.Activate()
-		apuhelp.lblTopic.Text = sTopic
-		apuhelp.txtText.Text = sText
+		frmHelpWindow.Show()
+		frmHelpWindow.Activate()
+		frmHelpWindow.lblTopic.Text = sTopic
+		frmHelpWindow.txtText.Text = sText
 	End Sub
 
 	Private Sub btnSaveInputs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveInputs.Click

@@ -152,18 +152,12 @@ Partial Friend Class frmOutput
         ''' Pick is not used because this caption exists only in the four-way split.
         ''' </summary>
         Private Function GetCategory3(ByVal Pick As Integer) As String
-            Dim sCaption As String
-
-            sCaption = "Females, ages 18-44"
-            Return sCaption
+            Return "Females, ages 18-44"
         End Function
 
 
         Private Function GetCategory4(ByVal Pick As Integer) As String
-            Dim sCaption As String
-
-            sCaption = "Females, ages 45+"
-            Return sCaption
+            Return "Females, ages 45+"
         End Function
 
 

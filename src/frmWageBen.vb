@@ -679,8 +679,8 @@ ERR_HANDLER:
     End Sub
 
     Private Sub btnBenMultHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnBenMultHelp.Click
-        Dim apuhelp As New frmBenMultHelp
-        apuhelp.ShowDialog()
+        Dim frmHelpWindow As New frmBenMultHelp
+        frmHelpWindow.ShowDialog()
     End Sub
 
     Private Sub txtHWReportCount1a_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHWReportCount1a.Leave
@@ -1127,8 +1127,6 @@ ERR_HANDLER:
                 e.Handled = True
 
             Case Else
-                Dim tb As TextBox
-                tb = CType(sender, TextBox)
                 Select Case CStr(e.KeyChar)
 
                     Case Chr(13), Chr(10), Chr(9)
@@ -1157,26 +1155,26 @@ ERR_HANDLER:
 
     Private Sub btnHelpWageNums_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpWageNums.Click
         ' Each click opens a new non-modal help window.
-        Dim apuhelp As New frmHelp
+        Dim frmHelpWindow As New frmHelp
 
-        apuhelp.Show()
-        apuhelp.Activate()
-        apuhelp.lblTopic.Text = "Hourly wages and benefits default values"
+        frmHelpWindow.Show()
+        frmHelpWindow.Activate()
+        frmHelpWindow.lblTopic.Text = "Hourly wages and benefits default values"
         ' The wording follows nPBPick because the Don't Know wage defaults differ depending on
         ' whether benefit shares are known.
         If nPBPick = 0 Or nPBPick = -1 Then
-            apuhelp.txtText.Text = "If you select ""Don't Know"" (and don't specify the percent of employees who receive benefits), the estimated average compensation for employees in your company is based on a weighted average of compensation amounts for employees who do and do not receive benefits in your industry."
+            frmHelpWindow.txtText.Text = "If you select ""Don't Know"" (and don't specify the percent of employees who receive benefits), the estimated average compensation for employees in your company is based on a weighted average of compensation amounts for employees who do and do not receive benefits in your industry."
         Else
-            apuhelp.txtText.Text = "If you select ""Don't Know"" (and specify the percent of employees who receive benefits), hourly wages for employees in your company are estimated using industry-based averages of wages and benefits."
+            frmHelpWindow.txtText.Text = "If you select ""Don't Know"" (and specify the percent of employees who receive benefits), hourly wages for employees in your company are estimated using industry-based averages of wages and benefits."
         End If
     End Sub
 
     Private Sub btnHelpPctBens_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpPctBens.Click
-        Dim apuhelp As New frmHelp
+        Dim frmHelpWindow As New frmHelp
 
-        apuhelp.Show()
-        apuhelp.Activate()
-        apuhelp.lblTopic.Text = "Percent receiving benefits default values"
-        apuhelp.txtText.Text = "If you select ""Don't Know"", the percent of the employees in your company who receive benefits is estimated based on an industry-based average."
+        frmHelpWindow.Show()
+        frmHelpWindow.Activate()
+        frmHelpWindow.lblTopic.Text = "Percent receiving benefits default values"
+        frmHelpWindow.txtText.Text = "If you select ""Don't Know"", the percent of the employees in your company who receive benefits is estimated based on an industry-based average."
     End Sub
 End Class
